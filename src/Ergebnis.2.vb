@@ -1,0 +1,142 @@
+Partial Public Class Ergebnis
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Ergebnis_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+
+    End Sub
+
+    ''' <summary>
+    ''' Sets up the per-task tables and file paths, then either shows and saves the session just
+    ''' finished or starts loading stored results. Index 0 of each task table is a placeholder; 1 to
+    ''' 4 are circle, string, scale and tone.
+    ''' </summary>
+    Private Sub Ergebnis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim sNeuerGrösseFürEinzel As Size
+        Dim pErgLoadingLoc As Point
+
+        sNeuerGrösseFürEinzel.Height = 719
+        sNeuerGrösseFürEinzel.Width = 980
+
+        sizGrösseZuvor.Height = 718
+        sizGrösseZuvor.Width = 980
+
+        sizGrösseFürEinzel.Height = 624
+        sizGrösseFürEinzel.Width = 984
+
+        ' Indexes 0 to 4 are written, so this array and strAufgabenName must already hold at least
+        ' five elements when Load runs.
+        shtReferenzwertAufg(0) = 0
+        shtReferenzwertAufg(1) = 350
+        shtReferenzwertAufg(2) = 250
+        shtReferenzwertAufg(3) = 250
+        shtReferenzwertAufg(4) = 350
+
+        strAufgabenName(0) = " --- "
+        strAufgabenName(1) = "Kreis"
+        strAufgabenName(2) = "Zeichen"
+        strAufgabenName(3) = "Skala"
+        strAufgabenName(4) = "Ton"
+
+        ' Wenn das die Anzeigesituation BEIM START des Progs ist, dann kann TrainingStart = False sein!
+        If Hauptformular.TrainingStart = False Then
+            ' Only ever set to True here, so a new form instance decides the mode from
+            ' TrainingStart alone.
+            blnErgebnisAnzeigeOhneTraining = True
+        End If
+
+        If blnErgebnisAnzeigeOhneTraining Then
+            strUserName = Hauptformular.cboUsername.SelectedItem
+        Else
+            strUserName = ZDivideMain.UserName
+        End If
+
+        strMainSavePath = Hauptformular.strMainSavePath
+        strResultPath = Hauptformular.strResultPath
+        ' Adds the separator before the user folder, e.g. "C:\Results" becomes "C:\Results\" +
+        ' user name.
+        If Microsoft.VisualBasic.Right(strResultPath, 1) <> "\" Then
+            strResultPath &= "\"
+        End If
+        strResultPath &= strUserName
+
+        ' Index 0 is the user's folder itself; 1 to 4 follow the task order of strAufgabenName.
+        astrDateiFullName(0) = strResultPath
+        astrDateiFullName(1) = strResultPath & "\circle.bin"
+        astrDateiFullName(2) = strResultPath & "\string.bin"
+        astrDateiFullName(3) = strResultPath & "\scale.bin"
+        astrDateiFullName(4) = strResultPath & "\tone.bin"
+
+        ' Zoom is a factor, so 0.3 becomes 30. The result must lie within the track bar's Minimum
+        ' and Maximum, or setting Value throws.
+        trbZoom.Value = ppcDruckTrainingVorschau.Zoom * 100
+
+        If blnErgebnisAnzeigeOhneTraining = False Then
+
+            cmdEnde.Text = "Be&enden"
+            cmdNochmal.Enabled = True
+
+            ' hier jetzt Ergebnisse schreiben:
+            TextErgebnisseAnzeigen()
+
+            ' Runs before the worker is started further down, so the save is finished by then.
+            Ergebnisse_Speichern()
+
+        Else
+
+            cmdEnde.Text = "&Zurück"   ' Text ändert sich, andere Aufgabe
+            cmdNochmal.Enabled = False
+
+            ' Each branch starts the worker exactly once. A second RunWorkerAsync while it is busy
+            ' throws InvalidOperationException.
+            bgwBackgroundWorker.RunWorkerAsync()
+
+            strUserName = Trim(Hauptformular.cboUsername.SelectedItem)
+            lblZusfassDaten.Text = "Bitte warten - frühere Ergebnisse suchen / einlesen... 1%"
+            lblZusfassDatenA.Text = "Bitte warten - frühere Ergebnisse suchen / einlesen... 1%"
+            lblZusfassName.Text = ""
+            lblZusfassNameA.Text = ""
+            lblGesamtPunkte.Text = " - "
+            lblGesamtPunkte.Text = " - "
+            lblPunkteProMinute.Text = " - "
+            lblMWGesamt.Text = " - "
+            lblQualitätGesamt.Text = " - "
+
+        End If
+
+
+        sizGrösseZuvor = Me.Size
+
+        pnlEinzelLoading.Visible = True
+        pErgLoadingLoc.X = 20
+        pErgLoadingLoc.Y = 20
+        pnlEinzelLoading.Location = pErgLoadingLoc
+
+        If blnErgebnisAnzeigeOhneTraining = False Then
+            bgwBackgroundWorker.RunWorkerAsync()
+        End If
+
+
+        ' erst nur testen, ob eine Datei überhaupt vorhanden ist
+        Dim CircleResultsFile As New IO.FileInfo(astrDateiFullName(1))
+        Dim StringResultsFile As New IO.FileInfo(astrDateiFullName(2))
+        Dim ScaleResultsFile As New IO.FileInfo(astrDateiFullName(3))
+        Dim ToneResultsFile As New IO.FileInfo(astrDateiFullName(4))
+
+        Dim blnAufgabenDateienSindVorhanden As Boolean
+
+        ' One existing task file is enough. Or evaluates all four Exists checks.
+        blnAufgabenDateienSindVorhanden = CircleResultsFile.Exists Or StringResultsFile.Exists Or ScaleResultsFile.Exists Or ToneResultsFile.Exists
+
+        If blnAufgabenDateienSindVorhanden = False Then
+
+            ' After a session, this replaces whatever TextErgebnisseAnzeigen put into these
+            ' labels.
+            lblZusfassDaten.Text = "Keine Ergebnisdateien gefunden"
+            lblZusfassDatenA.Text = "Keine Ergebnisdateien gefunden"
+
+        End If
+
+
+    End Sub
+End Class

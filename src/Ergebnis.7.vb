@@ -1,0 +1,119 @@
+Partial Public Class Ergebnis
+    Inherits System.Windows.Forms.Form
+
+#Region " Member"
+#End Region
+#Region " Benutzerdefinierte Prozeduren"
+
+#End Region
+#Region " Ereignisprozeduren"
+
+
+#Region " Menu Datei"
+
+    Private Sub btnDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrucken.Click
+        If DruckenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            DruckDokTraining.Print()
+        End If
+    End Sub
+#End Region
+#Region " Form Ergebnis"
+
+
+    Private Sub trbZoom_Scroll(ByVal sender As Object, ByVal e As System.EventArgs) Handles trbZoom.Scroll
+        blnUserAendertZoom = True
+        ' VB "/" always divides as Double, so trackbar value 75 gives zoom 0.75.
+        ppcDruckTrainingVorschau.Zoom = trbZoom.Value / 100
+        blnUserAendertZoom = False
+    End Sub
+#End Region
+
+#Region " Drucken Training"
+    Private Sub DruckDokTraining_BeginPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles DruckDokTraining.BeginPrint
+        ' A chosen page range starts at FromPage; every other range starts at page 1.
+        With DruckDokTraining.PrinterSettings
+            If .PrintRange = Printing.PrintRange.SomePages Then
+                SeiteNr = .FromPage
+            Else
+                SeiteNr = 1
+            End If
+        End With
+    End Sub
+    Private Sub DruckDokTraining_EndPrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles DruckDokTraining.EndPrint
+        ' BeginPrint sets only SeiteNr, so the other counters are reset here for the next print or
+        ' preview run to start over.
+        SeiteNr = -1
+        MaxPage = 1
+        AktuelleReaktionKreisPrintOut = -1
+        AktuelleReaktionSkalaPrintOut = -1
+        AktuelleReaktionTonPrintOut = -1
+        AktuelleReaktionZeichenPrintOut = -1
+        AktuelleZeilePrintOut = -1
+    End Sub
+#End Region
+
+#Region " Grössenanpassung"
+
+    Private Sub Ergebnis_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Only the step out of Maximized starts the timer. Its tick applies the stored size after
+        ' this handler has returned.
+        If (Me.WindowState <> FormWindowState.Maximized) And _
+        (fwsWindowStateZuvor = FormWindowState.Maximized) And _
+        Not blnUserAendertZoom Then
+            timGroessenAnpassung.Enabled = True
+        End If
+
+        ' Width > 0 is required because PrintPreviewControl.Zoom rejects zero. A width of 660
+        ' gives zoom 660 / 880 = 0.75 and trackbar value 75.
+        If tabErgebnis.SelectedIndex = 5 And _
+        Not blnUserAendertZoom And ppcDruckTrainingVorschau.Width > 0 Then
+            ppcDruckTrainingVorschau.Zoom = ppcDruckTrainingVorschau.Width / 880
+            trbZoom.Value = ppcDruckTrainingVorschau.Width / 880 * 100
+        End If
+        fwsWindowStateZuvor = Me.WindowState
+    End Sub
+
+    Private Sub Ergebnis_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs)
+        blnUserAendertZoom = True
+    End Sub
+
+    Private Sub Ergebnis_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Tab index 3 keeps its own size; all other tabs share one.
+        If tabErgebnis.SelectedIndex = 3 Then
+            sizGrösseFürEinzel = Me.Size
+        Else
+            sizGrösseZuvor = Me.Size
+        End If
+        blnUserAendertZoom = False
+    End Sub
+
+    Private Sub Ergebnis_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs)
+        ' Restores the stored size of the current tab group. This is skipped while maximized,
+        ' during a user drag, or while blnReflektorischeAenderungGroesse is set.
+        If Not blnReflektorischeAenderungGroesse And _
+        Not blnUserAendertZoom AndAlso Me.WindowState <> FormWindowState.Maximized Then
+            Me.SuspendLayout()
+            If tabErgebnis.SelectedIndex = 3 Then
+                Me.Size = sizGrösseFürEinzel
+            Else
+                Me.Size = sizGrösseZuvor
+            End If
+            Me.ResumeLayout()
+        End If
+    End Sub
+
+    Private Sub timGroessenAnpassung_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles timGroessenAnpassung.Tick
+        If tabErgebnis.SelectedIndex = 3 Then
+            Me.Size = sizGrösseFürEinzel
+        Else
+            Me.Size = sizGrösseZuvor
+        End If
+
+        ' Disabling the timer here makes it fire once per restore.
+        timGroessenAnpassung.Enabled = False
+    End Sub
+
+#End Region
+
+#End Region
+End Class

@@ -1,0 +1,6 @@
+Partial Public Class Hauptformular
+    Inherits System.Windows.Forms.Form
+
+#Region "Deklarationsteil Hauptformular"
+#End Region
+End Class
