@@ -310,7 +310,7 @@ Partial Public Class Hauptformular
     ''' Settings are written only after training was started and only if saving was not suppressed.
     ''' Closing without a start leaves the stored configuration untouched.
     ''' </summary>
-    Private Sub Hauptformular_FormClosing(sender As Object, e As FormClosingEventArgs)
+    Private Sub Hauptformular_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         If TrainingStart = True Then
             If blnNichtSpeichern = False Then
                 ' The training PC configuration goes to strMainSavePath. The trainer configuration

@@ -6,7 +6,7 @@ Partial Public Class Hauptformular
 
 #End Region
 
-    Private Sub Anmeldung_Load(sender As Object, e As System.EventArgs)
+    Private Sub Anmeldung_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         ' Log lines print the milliseconds since this restart, padded to five digits. For example,
         ' 42 becomes "00042".
         stwTestStopWatch.Restart()
@@ -272,6 +272,7 @@ Partial Public Class Hauptformular
         If blnLogFileMode = True Then LogFile_Speichern(SysUserSessionID & stwTestStopWatch.ElapsedMilliseconds.ToString("00000") & strFeedbackText & vbNewLine)
         NamenOptionenDatei_Laden()
 
+        blnHauptformularIstGeladen = True
     End Sub
 
     Private Sub btnInstruktion_Click(sender As Object, e As EventArgs) Handles btnInstruktion.Click

@@ -516,6 +516,85 @@ Partial Public Class Hauptformular
         End If
     End Sub
 
+    ''' <summary>
+    ''' Counterpart of SwitchToVollversion: the program trains with the settings it has, the groups
+    ''' that the full version unlocks stay locked, and the purchase and update controls show.
+    ''' </summary>
+    Private Sub SwitchToShareware()
+        If Not blnVollversion Then
+            lblLizenztyp.Text = "Shareware"
+            blnTrainingMoeglich = True
+            cmdStartTraining.Enabled = True
+            GruppeDauer.Enabled = False
+            GruppeBenutzer.Enabled = False
+            GruppeAdaptivität.Enabled = False
+            GruppeIntervall.Enabled = False
+            GruppeSpezial.Enabled = False
+            GruppeWKeit.Enabled = False
+            grpAblenker.Enabled = False
+            grpSaveSettings.Enabled = False
+            Me.lblLinkZDivide.Visible = True
+            Me.lblUpdateInfo.Visible = True
+            Me.lblUpdates.Visible = True
+            Me.lblLinkUpdatesManuell.Visible = True
+            Me.rbtUpdatesAutomatisch.Visible = True
+            Me.rbtUpdatesManuell.Visible = True
+        Else
+            MsgBox("Falscher Prozeduraufruf (SW)")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Builds the information of this computer in the layout that ZKeySearchNCheck uses for a drive.
+    ''' </summary>
+    Private Sub SystemPreKeyErzeugen()
+        strInfosForPreKey = "äöü€"
+        strInfosForPreKey &= Strings.Left(Environment.MachineName & "äöü€äöü€äöü€äöü€äöü€äöü€äöü€äöü€äöü€", 36)
+        strInfosForPreKey &= Strings.Left(Environment.OSVersion.VersionString & "äöü€äöü€äöü€äöü€äöü€äöü€", 24)
+        strInfosForPreKey &= Strings.Left(Environment.ProcessorCount & "äöü€äöü€äöü€", 12)
+        strInfosForPreKey &= Strings.Left(Environment.SystemDirectory & "äöü€äöü€äöü€", 12)
+        strInfosForPreKey &= Strings.Left(Environment.UserDomainName & "äöü€äöü€äöü€", 12)
+    End Sub
+
+    ''' <summary>
+    ''' Turns strInfosForPreKey into the system key, 11 digits shown as 123.1234.1234.
+    ''' </summary>
+    Private Sub PreKey_Umrechnen()
+        Dim bytHash() As Byte = SHA256.Create().ComputeHash(System.Text.Encoding.UTF8.GetBytes(strInfosForPreKey))
+        Dim strZiffern As String = (BitConverter.ToUInt64(bytHash, 0) Mod 100000000000UL).ToString("00000000000")
+        lblSystemKey.Text = Strings.Left(strZiffern, 3) & "." & Mid(strZiffern, 4, 4) & "." & Mid(strZiffern, 8, 4)
+    End Sub
+
+    ''' <summary>
+    ''' Checks a product key of five groups of five characters against the groups that belong to
+    ''' the system key in lblSystemKey. False checks the groups taken from the key list into
+    ''' strTestProdSysKey and, when they fit, takes them into strProductSystemKey; True checks the
+    ''' typed strProductSystemKey. Both hold the groups at the even slots 0 to 8; case does not
+    ''' matter.
+    ''' </summary>
+    Private Function ProdSysKey_Prüfen(ByVal blnEingabe As Boolean) As Boolean
+        Const strZeichenVorrat As String = "ABCDEFGHJKLMNPQRSTUVWXYZ23456789"
+        Dim strPrüfKey() As String = If(blnEingabe, strProductSystemKey, strTestProdSysKey)
+        Dim bytHash() As Byte = New HMACSHA256(System.Text.Encoding.UTF8.GetBytes("Z-Divide Produkt-System-Schlüssel")).ComputeHash(System.Text.Encoding.UTF8.GetBytes(Trim(lblSystemKey.Text)))
+        Dim intI As Integer
+
+        If strPrüfKey Is Nothing OrElse strPrüfKey.Length < 9 Then Return False
+        For intI = 0 To 8 Step 2
+            If Len(Trim(strPrüfKey(intI))) <> 5 Then Return False
+        Next
+        For intI = 0 To 24
+            If UCase(Mid(Trim(strPrüfKey(2 * (intI \ 5))), intI Mod 5 + 1, 1)) <> strZeichenVorrat.Chars(bytHash(intI) Mod 32) Then Return False
+        Next
+
+        If Not blnEingabe Then
+            ReDim strProductSystemKey(8)
+            For intI = 0 To 8
+                strProductSystemKey(intI) = If(intI Mod 2 = 0, UCase(Trim(strTestProdSysKey(intI))), "-")
+            Next
+        End If
+        Return True
+    End Function
+
 
 #End Region
 

@@ -1,0 +1,50 @@
+''' <summary>
+''' Points the program's save folder at a temporary folder through its own alternate-path option
+''' for the whole run, and puts the registry values back afterwards.
+''' </summary>
+<SetUpFixture>
+Public Class Hilfen
+    Private Const Schlüssel As String = "HKEY_CURRENT_USER\Software\Z-Neuro-Tools\Z-Divide"
+    Private Shared ReadOnly Namen() As String = {"UseAlternateSavePath", "AlternateSavePath", "UseLogFile"}
+    Private Shared Alte(2) As Object
+    Friend Shared Ordner As String
+
+    <OneTimeSetUp>
+    Public Sub Vorher()
+        For i As Integer = 0 To 2
+            Alte(i) = Microsoft.Win32.Registry.GetValue(Schlüssel, Namen(i), Nothing)
+        Next
+        Ordner = Path.Combine(Path.GetTempPath(), "zdivide-test-" & Guid.NewGuid().ToString("N")) & "\"
+        Directory.CreateDirectory(Ordner)
+        RegistrySetzen("1", Ordner)
+    End Sub
+
+    <OneTimeTearDown>
+    Public Sub Nachher()
+        Schliessen()
+        Using k = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\Z-Neuro-Tools\Z-Divide")
+            For i As Integer = 0 To 2
+                If Alte(i) Is Nothing Then k.DeleteValue(Namen(i), False) Else k.SetValue(Namen(i), Alte(i))
+            Next
+        End Using
+        Directory.Delete(Ordner, True)
+    End Sub
+
+    Friend Shared Sub RegistrySetzen(benutzen As String, pfad As String)
+        Microsoft.Win32.Registry.SetValue(Schlüssel, "UseAlternateSavePath", benutzen)
+        Microsoft.Win32.Registry.SetValue(Schlüssel, "AlternateSavePath", pfad)
+    End Sub
+
+    ''' <summary>Shows a fresh main window, as the program's start does.</summary>
+    Friend Shared Function Starten() As Hauptformular
+        Schliessen()
+        Dim f As Hauptformular = ZDivide.My.MyProject.Forms.Hauptformular
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Friend Shared Sub Schliessen()
+        ZDivide.My.MyProject.Forms.Hauptformular = Nothing
+    End Sub
+End Class
