@@ -1,6 +1,43 @@
 Partial Public Class Ergebnis
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Allocates what Load and the loaders write. Slot arrays run 1 to 7: 1 to 3 the upper row LO,
+    ''' MO, RO, 4 to 6 the lower row LU, MU, RU, 7 Ton.
+    ''' </summary>
+    Public Sub New()
+        InitializeComponent()
+        ReDim shtReferenzwertAufg(4)
+        ReDim strAufgabenName(4)
+        ReDim astrDateiFullName(4)
+        amtTrainingsdaten = New System.Collections.ArrayList
+        ReDim shtTempRTFelderFeld(7)
+        ReDim intReizeGesamt(7)
+        ReDim intRichtige(7)
+        ReDim intFehler(7)
+        ReDim intAuslassungen(7)
+        ReDim shtReizIntervall(7)
+        ReDim sngPunkteProMinute(7)
+        ReDim sngZieleProMinute(7)
+        intBigStepMinus = 25
+        intBigStepPlus = 25
+        X_Null = 18
+        Y_Null = 270
+        ' Columns of the default arrangement: Zeichen left, Kreis middle, Skala right
+        LocationLinks = grpZeichen.Location
+        LocationMitte = grpKreis.Location
+        LocationRechts = grpSkala.Location
+    End Sub
+
+    Private Sub cmdNochmal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNochmal.Click
+        Hauptformular.blnTrainAgain = True
+        Me.Close()
+    End Sub
+
+    Private Sub cmdEnde_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEnde.Click
+        Me.Close()
+    End Sub
+
     Private Sub Ergebnis_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
 
     End Sub
@@ -10,7 +47,7 @@ Partial Public Class Ergebnis
     ''' finished or starts loading stored results. Index 0 of each task table is a placeholder; 1 to
     ''' 4 are circle, string, scale and tone.
     ''' </summary>
-    Private Sub Ergebnis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Ergebnis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim sNeuerGrösseFürEinzel As Size
         Dim pErgLoadingLoc As Point

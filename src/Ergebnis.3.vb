@@ -135,19 +135,19 @@ Partial Public Class Ergebnis
                 TonTempoMW = CInt(TonTempoMW)
             End If
 
-            ' Each screen position names a task by letter: "l" places grpZeichen, "k" grpKreis,
-            ' "r" grpSkala. Any other letter moves no group. No group is moved for the Ton task.
-            If ZDivideMain.AufgabeLinks = "l" Then grpZeichen.Location = LocationLinks
+            ' Each screen position names a task by letter as Hauptformular writes it: "z" places
+            ' grpZeichen, "k" grpKreis, "t" grpSkala. No group is moved for the Ton task.
+            If ZDivideMain.AufgabeLinks = "z" Then grpZeichen.Location = LocationLinks
             If ZDivideMain.AufgabeLinks = "k" Then grpKreis.Location = LocationLinks
-            If ZDivideMain.AufgabeLinks = "r" Then grpSkala.Location = LocationLinks
+            If ZDivideMain.AufgabeLinks = "t" Then grpSkala.Location = LocationLinks
 
-            If ZDivideMain.AufgabeMitte = "l" Then grpZeichen.Location = LocationMitte
+            If ZDivideMain.AufgabeMitte = "z" Then grpZeichen.Location = LocationMitte
             If ZDivideMain.AufgabeMitte = "k" Then grpKreis.Location = LocationMitte
-            If ZDivideMain.AufgabeMitte = "r" Then grpSkala.Location = LocationMitte
+            If ZDivideMain.AufgabeMitte = "t" Then grpSkala.Location = LocationMitte
 
-            If ZDivideMain.AufgabeRechts = "l" Then grpZeichen.Location = LocationRechts
+            If ZDivideMain.AufgabeRechts = "z" Then grpZeichen.Location = LocationRechts
             If ZDivideMain.AufgabeRechts = "k" Then grpKreis.Location = LocationRechts
-            If ZDivideMain.AufgabeRechts = "r" Then grpSkala.Location = LocationRechts
+            If ZDivideMain.AufgabeRechts = "t" Then grpSkala.Location = LocationRechts
 
             ' TotalMilliseconds is a Double, so the training time keeps fractions of a
             ' millisecond.
@@ -638,5 +638,43 @@ Partial Public Class Ergebnis
         End If
     End Sub
 
+    ''' <summary>
+    ''' Statistics of one task's entries (greater than 0 a correct reaction time in ms, below 0 an
+    ''' error, 0 an omission), read by position: 0 mean, 1 median and 2 standard deviation of the
+    ''' correct times, 3 correct, 4 errors, 5 omissions, 6 outliers (more than two standard
+    ''' deviations from the mean), 7 points (a reaction at the task's reference time or faster
+    ''' earns a full point), 8 all entries as text, 9 the correct times ascending.
+    ''' </summary>
+    Private Function MW_MD_SD_Richt_Fehl_Ausl_Ausr_Punkte_strRTs_strRTsSort(ByVal Aufgabe As Integer, ByVal RTFeld() As Short) As Object
+        Dim lstRichtige As New List(Of Short)
+        Dim dblMW, dblMD, dblSD, dblPunkte As Double
+        Dim intFehler, intAuslassungen, intAusreisser As Integer
+
+        If RTFeld Is Nothing Then RTFeld = New Short() {}
+        For Each shtRT As Short In RTFeld
+            If shtRT > 0 Then
+                lstRichtige.Add(shtRT)
+                dblPunkte += Math.Min(1, shtReferenzwertAufg(Aufgabe) / shtRT)
+            ElseIf shtRT < 0 Then
+                intFehler += 1
+            Else
+                intAuslassungen += 1
+            End If
+        Next
+        lstRichtige.Sort()
+
+        Dim n As Integer = lstRichtige.Count
+        If n > 0 Then
+            dblMW = lstRichtige.Average(Function(x) CDbl(x))
+            If n Mod 2 = 1 Then dblMD = lstRichtige(n \ 2) Else dblMD = (CDbl(lstRichtige(n \ 2 - 1)) + lstRichtige(n \ 2)) / 2
+        End If
+        If n > 1 Then
+            dblSD = Math.Sqrt(lstRichtige.Sum(Function(x) (x - dblMW) ^ 2) / (n - 1))
+            intAusreisser = lstRichtige.Where(Function(x) Math.Abs(x - dblMW) > 2 * dblSD).Count()
+        End If
+
+        Return New Object() {dblMW, dblMD, dblSD, n, intFehler, intAuslassungen, intAusreisser, dblPunkte,
+                             String.Join("; ", RTFeld), String.Join("; ", lstRichtige)}
+    End Function
 
 End Class

@@ -87,4 +87,214 @@ Partial Public Class Ergebnis
 
     End Sub
 
+    ''' <summary>
+    ''' Appends a record per trained task to the task's file in the user folder (circle.bin,
+    ''' string.bin, scale.bin, tone.bin), from what TextErgebnisseAnzeigen computed. A new file
+    ''' starts with SpeicherVersion. Nothing is saved after an aborted training or without a
+    ''' writable folder.
+    ''' </summary>
+    Private Sub Ergebnisse_Speichern()
+        If blnNichtSpeichern Or Hauptformular.blnNichtSpeichern Then Exit Sub
+
+        IO.Directory.CreateDirectory(astrDateiFullName(0))
+        If KreisTraining Then Ergebnis_Anhängen(1, "k"c, KreisAnzahl, KreisR, KreisF, KreisA, KreisTempoMW, KreisMW, KreisPunkte, shtKreisRTFeld)
+        If ZeichenTraining Then Ergebnis_Anhängen(2, "z"c, ZeichenAnzahl, ZeichenR, ZeichenF, ZeichenA, ZeichenTempoMW, ZeichenMW, ZeichenPunkte, shtZeichenRTFeld)
+        If SkalaTraining Then Ergebnis_Anhängen(3, "t"c, SkalaAnzahl, SkalaR, SkalaF, SkalaA, SkalaTempoMW, SkalaMW, SkalaPunkte, shtSkalaRTFeld)
+        If TonTraining Then Ergebnis_Anhängen(4, " "c, TonAnzahl, TonR, TonF, TonA, TonTempoMW, TonMW, TonPunkte, shtTonRTFeld)
+    End Sub
+
+    ''' <summary>
+    ''' One record: Int64 start, Int32 duration (ms), Byte slot (4 to 6 by the task's letter in
+    ''' AufgabeLinks, Mitte, Rechts, 7 Ton), Byte adaptivity, Int16 mean interval, Int32 stimuli,
+    ''' correct, errors, omissions, Int16 mean correct time, Single points, Single quality (0 to 1),
+    ''' Int16 longest correct time, Int32 n and n Int16 entries.
+    ''' </summary>
+    Private Sub Ergebnis_Anhängen(ByVal Aufgabe As Integer, ByVal Buchstabe As Char, ByVal Anzahl As Integer, ByVal R As Integer, ByVal F As Integer, ByVal A As Integer,
+                                  ByVal TempoMW As Double, ByVal MW As Double, ByVal Punkte As Double, ByVal RTFeld() As Short)
+        Dim bytSlot As Byte = 7
+        If ZDivideMain.AufgabeLinks = Buchstabe Then bytSlot = 4
+        If ZDivideMain.AufgabeMitte = Buchstabe Then bytSlot = 5
+        If ZDivideMain.AufgabeRechts = Buchstabe Then bytSlot = 6
+        If RTFeld Is Nothing Then RTFeld = New Short() {}
+
+        Dim blnNeueDatei As Boolean = Not IO.File.Exists(astrDateiFullName(Aufgabe))
+        Using bnwDatei As New IO.BinaryWriter(New IO.FileStream(astrDateiFullName(Aufgabe), IO.FileMode.Append))
+            If blnNeueDatei Then bnwDatei.Write(ZDivideMain.SpeicherVersion)
+            bnwDatei.Write(datStartzeit.Ticks)
+            bnwDatei.Write(TrainingszeitspanneInMS)
+            bnwDatei.Write(bytSlot)
+            bnwDatei.Write(ZDivideMain.Adaptivität)
+            bnwDatei.Write(CShort(TempoMW))
+            bnwDatei.Write(Anzahl)
+            bnwDatei.Write(R)
+            bnwDatei.Write(F)
+            bnwDatei.Write(A)
+            bnwDatei.Write(CShort(MW))
+            bnwDatei.Write(CSng(Punkte))
+            bnwDatei.Write(If(R + F + A > 0, CSng(R / (R + F + A)), 0.0F))
+            bnwDatei.Write(If(RTFeld.Length > 0, Math.Max(RTFeld.Max(), 0S), 0S))
+            bnwDatei.Write(RTFeld.Length)
+            For Each shtRT As Short In RTFeld
+                bnwDatei.Write(shtRT)
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Worker thread: reads every record of the user's result files into amtTrainingsdaten, the
+    ''' tasks of one training merged into one entry, then prepares the long-term chart. A cut-off
+    ''' record ends its file.
+    ''' </summary>
+    Private Sub AlteErgebnisseLaden()
+        Dim lngGesamt, lngGelesen As Long
+        Dim intAufgabe As Integer
+
+        For intAufgabe = 1 To 4
+            If IO.File.Exists(astrDateiFullName(intAufgabe)) Then lngGesamt += New IO.FileInfo(astrDateiFullName(intAufgabe)).Length
+        Next
+
+        For intAufgabe = 1 To 4
+            If Not IO.File.Exists(astrDateiFullName(intAufgabe)) Then Continue For
+            Using bnrDatei As New IO.BinaryReader(IO.File.OpenRead(astrDateiFullName(intAufgabe)))
+                Dim stmDatei As IO.Stream = bnrDatei.BaseStream
+                Try
+                    bnrDatei.ReadInt16()
+                    Do While stmDatei.Position < stmDatei.Length
+                        Dim intPos As Integer = CInt(stmDatei.Position)
+                        Dim lngZeitpunkt As Long = bnrDatei.ReadInt64()
+                        Dim intDauer As Integer = bnrDatei.ReadInt32()
+                        Dim bytSlot As Byte = bnrDatei.ReadByte()
+                        stmDatei.Seek(1 + 2 + 16, IO.SeekOrigin.Current)
+                        Dim shtMW As Short = bnrDatei.ReadInt16()
+                        Dim sngPunkte As Single = bnrDatei.ReadSingle()
+                        Dim sngQualität As Single = bnrDatei.ReadSingle()
+                        Dim shtMax As Short = bnrDatei.ReadInt16()
+                        Dim intAnzahl As Integer = bnrDatei.ReadInt32()
+                        If intAnzahl < 0 Or stmDatei.Length - stmDatei.Position < 2L * intAnzahl Then Exit Do
+                        stmDatei.Seek(2L * intAnzahl, IO.SeekOrigin.Current)
+
+                        Dim bytTyp(7), shtWert(7), shtMaximum(7) As Short
+                        Dim intDateiPos(7) As Integer
+                        Dim sngPkte(7), sngQual(7) As Single
+                        If bytSlot < 1 Or bytSlot > 7 Then Continue Do
+                        bytTyp(bytSlot) = intAufgabe
+                        intDateiPos(bytSlot) = intPos
+                        shtWert(bytSlot) = shtMW
+                        sngPkte(bytSlot) = sngPunkte
+                        sngQual(bytSlot) = sngQualität
+                        shtMaximum(bytSlot) = shtMax
+                        Trainingsdaten_Integrieren(New mtTrainingsDaten(lngZeitpunkt, intDauer,
+                            bytTyp(1), bytTyp(2), bytTyp(3), bytTyp(4), bytTyp(5), bytTyp(6), bytTyp(7),
+                            intDateiPos(1), intDateiPos(2), intDateiPos(3), intDateiPos(4), intDateiPos(5), intDateiPos(6), intDateiPos(7),
+                            shtWert(1), shtWert(2), shtWert(3), shtWert(4), shtWert(5), shtWert(6), shtWert(7),
+                            sngPkte(1), sngPkte(2), sngPkte(3), sngPkte(4), sngPkte(5), sngPkte(6), sngPkte(7),
+                            sngQual(1), sngQual(2), sngQual(3), sngQual(4), sngQual(5), sngQual(6), sngQual(7),
+                            shtMaximum(1), shtMaximum(2), shtMaximum(3), shtMaximum(4), shtMaximum(5), shtMaximum(6), shtMaximum(7)))
+                        bgwBackgroundWorker.ReportProgress(CInt(100 * (lngGelesen + stmDatei.Position) / lngGesamt))
+                    Loop
+                Catch ex As IO.EndOfStreamException
+                End Try
+                lngGelesen += stmDatei.Length
+            End Using
+        Next
+
+        LangzeitVerlaufEinlesen()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the newest training in the "Verlauf Einzeltrainings" tab and opens the navigation.
+    ''' Without a training just done, the summary tabs show it too.
+    ''' </summary>
+    Private Sub LetztenDatensatzAnzeigen()
+        If amtTrainingsdaten.Count = 0 Then Exit Sub
+
+        TrainingAnzeigen(amtTrainingsdaten.Count - 1)
+        For Each btnNavigation As Button In {btnErstesTraining, btnLetztesTraining, btnZurück, btnVor, btnBigStepMinus, btnBigStepPlus}
+            btnNavigation.Enabled = True
+        Next
+        BenutzerKannDatensatzWechseln = True
+        If blnErgebnisAnzeigeOhneTraining Then TextErgebnisseAnzeigen()
+    End Sub
+
+    ''' <summary>
+    ''' Shows training lngIndex of amtTrainingsdaten: each slot that has a record is read back from
+    ''' its file into the slot arrays, then the boxes of the tab are filled.
+    ''' </summary>
+    Private Sub TrainingAnzeigen(ByVal lngIndex As Long)
+        Dim mtDaten As mtTrainingsDaten = amtTrainingsdaten(lngIndex)
+        Dim strSlot() As String = {"", "LO", "MO", "RO", "LU", "MU", "RU", "Ton"}
+        Dim bytTyp() As Byte = {0, mtDaten.TrainAufgTypLO, mtDaten.TrainAufgTypMO, mtDaten.TrainAufgTypRO, mtDaten.TrainAufgTypLU, mtDaten.TrainAufgTypMU, mtDaten.TrainAufgTypRU, mtDaten.TrainAufgTypTon}
+        Dim intDateiPos() As Integer = {0, mtDaten.TrainAufgDateiPosLO, mtDaten.TrainAufgDateiPosMO, mtDaten.TrainAufgDateiPosRO, mtDaten.TrainAufgDateiPosLU, mtDaten.TrainAufgDateiPosMU, mtDaten.TrainAufgDateiPosRU, mtDaten.TrainAufgDateiPosTon}
+        Dim intDauer As Integer = mtDaten.TrainingsDauer
+        Dim shtMW(7) As Short
+        Dim sngPunkte(7) As Single
+        Dim intAufgaben, intSummeIntervall As Integer
+        Dim dblSummeRT As Double
+
+        lngTrainingsDatumIndex = lngIndex
+        lngTrainingsDatum = mtDaten.TrainingsZeitpunkt
+        For intSlot As Integer = 1 To 7
+            intReizeGesamt(intSlot) = 0
+            intRichtige(intSlot) = 0
+            intFehler(intSlot) = 0
+            intAuslassungen(intSlot) = 0
+            shtReizIntervall(intSlot) = 0
+            sngPunkteProMinute(intSlot) = 0
+            sngZieleProMinute(intSlot) = 0
+            shtTempRTFelderFeld(intSlot) = New Short() {}
+            If intDateiPos(intSlot) > 0 And bytTyp(intSlot) > 0 Then
+                Using bnrDatei As New IO.BinaryReader(IO.File.OpenRead(astrDateiFullName(bytTyp(intSlot))))
+                    bnrDatei.BaseStream.Position = intDateiPos(intSlot) + 8 + 4 + 1
+                    shtAdaptivität = bnrDatei.ReadByte()
+                    shtReizIntervall(intSlot) = bnrDatei.ReadInt16()
+                    intReizeGesamt(intSlot) = bnrDatei.ReadInt32()
+                    intRichtige(intSlot) = bnrDatei.ReadInt32()
+                    intFehler(intSlot) = bnrDatei.ReadInt32()
+                    intAuslassungen(intSlot) = bnrDatei.ReadInt32()
+                    shtMW(intSlot) = bnrDatei.ReadInt16()
+                    sngPunkte(intSlot) = bnrDatei.ReadSingle()
+                    bnrDatei.BaseStream.Seek(4 + 2, IO.SeekOrigin.Current)
+                    Dim shtEinträge(bnrDatei.ReadInt32() - 1) As Short
+                    For i As Integer = 0 To shtEinträge.Length - 1
+                        shtEinträge(i) = bnrDatei.ReadInt16()
+                    Next
+                    shtTempRTFelderFeld(intSlot) = shtEinträge
+                End Using
+                If intDauer > 0 Then
+                    sngPunkteProMinute(intSlot) = sngPunkte(intSlot) * 60000 / intDauer
+                    sngZieleProMinute(intSlot) = (intRichtige(intSlot) + intAuslassungen(intSlot)) * 60000 / intDauer
+                End If
+                intAufgaben += 1
+                intSummeIntervall += shtReizIntervall(intSlot)
+                dblSummeRT += shtMW(intSlot) * intRichtige(intSlot)
+            End If
+
+            If intSlot < 7 Then Me.Controls.Find("lbl" & strSlot(intSlot) & "Typ", True)(0).Text = strAufgabenName(bytTyp(intSlot))
+            Dim blnDa As Boolean = intDateiPos(intSlot) > 0
+            Me.Controls.Find("txtReize" & strSlot(intSlot), True)(0).Text = If(blnDa, CStr(intReizeGesamt(intSlot)), "")
+            Me.Controls.Find("txtRichtige" & strSlot(intSlot), True)(0).Text = If(blnDa, CStr(intRichtige(intSlot)), "")
+            Me.Controls.Find("txtF" & strSlot(intSlot), True)(0).Text = If(blnDa, CStr(intFehler(intSlot)), "")
+            Me.Controls.Find("txtA" & strSlot(intSlot), True)(0).Text = If(blnDa, CStr(intAuslassungen(intSlot)), "")
+            Me.Controls.Find("txtRT" & strSlot(intSlot), True)(0).Text = If(blnDa, CStr(shtMW(intSlot)), "")
+            Me.Controls.Find("txtIntervall" & strSlot(intSlot), True)(0).Text = If(blnDa, CStr(shtReizIntervall(intSlot)), "")
+        Next
+
+        Dim datZeitpunkt As New Date(lngTrainingsDatum)
+        txtTrainingsNr.Text = lngIndex + 1
+        txtGesamtZahlTrainings.Text = amtTrainingsdaten.Count
+        txtDatum.Text = datZeitpunkt.ToShortDateString
+        txtStartzeit.Text = datZeitpunkt.ToLongTimeString
+        txtDauer.Text = Int(intDauer / 60000) & " Min " & Format(Int((intDauer Mod 60000) / 1000), "00") & " Sek"
+        txtReizeGesamt.Text = intReizeGesamt.Sum()
+        txtRichtigeReaktionen.Text = intRichtige.Sum()
+        txtFehler.Text = intFehler.Sum()
+        txtAuslassungen.Text = intAuslassungen.Sum()
+        txtGesamtRT.Text = If(intRichtige.Sum() > 0, CStr(CInt(dblSummeRT / intRichtige.Sum())), "-")
+        txtReizintervall.Text = If(intAufgaben > 0, CStr(intSummeIntervall \ intAufgaben), "-")
+        txtZieleGesamt.Text = intRichtige.Sum() + intAuslassungen.Sum()
+        txtZieleProMinute.Text = Format(sngZieleProMinute.Sum(), "0.00")
+        txtGesamtPunkte.Text = Format(sngPunkte.Sum(), "0.00")
+        txtAdaptivität.Text = Choose(shtAdaptivität + 1, "keine", "global", "spezifisch")
+    End Sub
+
 End Class

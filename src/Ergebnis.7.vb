@@ -54,7 +54,7 @@ Partial Public Class Ergebnis
 
 #Region " Grössenanpassung"
 
-    Private Sub Ergebnis_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Ergebnis_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.SizeChanged
         ' Only the step out of Maximized starts the timer. Its tick applies the stored size after
         ' this handler has returned.
         If (Me.WindowState <> FormWindowState.Maximized) And _
@@ -63,9 +63,10 @@ Partial Public Class Ergebnis
             timGroessenAnpassung.Enabled = True
         End If
 
-        ' Width > 0 is required because PrintPreviewControl.Zoom rejects zero. A width of 660
-        ' gives zoom 660 / 880 = 0.75 and trackbar value 75.
-        If tabErgebnis.SelectedIndex = 5 And _
+        ' On the preview tab (index 4) the zoom follows the width. Width > 0 is required because
+        ' PrintPreviewControl.Zoom rejects zero. A width of 660 gives zoom 660 / 880 = 0.75 and
+        ' trackbar value 75.
+        If tabErgebnis.SelectedIndex = 4 And _
         Not blnUserAendertZoom And ppcDruckTrainingVorschau.Width > 0 Then
             ppcDruckTrainingVorschau.Zoom = ppcDruckTrainingVorschau.Width / 880
             trbZoom.Value = ppcDruckTrainingVorschau.Width / 880 * 100
@@ -73,11 +74,11 @@ Partial Public Class Ergebnis
         fwsWindowStateZuvor = Me.WindowState
     End Sub
 
-    Private Sub Ergebnis_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Ergebnis_ResizeBegin(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeBegin
         blnUserAendertZoom = True
     End Sub
 
-    Private Sub Ergebnis_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Ergebnis_ResizeEnd(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.ResizeEnd
         ' Tab index 3 keeps its own size; all other tabs share one.
         If tabErgebnis.SelectedIndex = 3 Then
             sizGrösseFürEinzel = Me.Size
@@ -87,7 +88,7 @@ Partial Public Class Ergebnis
         blnUserAendertZoom = False
     End Sub
 
-    Private Sub Ergebnis_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs)
+    Private Sub Ergebnis_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles Me.Layout
         ' Restores the stored size of the current tab group. This is skipped while maximized,
         ' during a user drag, or while blnReflektorischeAenderungGroesse is set.
         If Not blnReflektorischeAenderungGroesse And _

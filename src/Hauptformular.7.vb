@@ -340,6 +340,7 @@ Partial Public Class Hauptformular
                     rbtUseStandardSavePath.Checked = True
                 Else
                     strMainSavePath = strDateiPrüfPfad
+                    blnNichtSpeichern = False
                 End If
             End If
 

@@ -44,7 +44,51 @@ Public Class Hilfen
         Return f
     End Function
 
+    Friend Shared ReadOnly Property Haupt As Hauptformular
+        Get
+            Return ZDivide.My.MyProject.Forms.Hauptformular
+        End Get
+    End Property
+
     Friend Shared Sub Schliessen()
         ZDivide.My.MyProject.Forms.Hauptformular = Nothing
     End Sub
 End Class
+
+''' <summary>Shows the results window as the training window opens it, and waits for its loader.</summary>
+Friend Module ErgebnisHilfen
+    Friend Function ErgebnisZeigen() As Ergebnis
+        Dim f As Ergebnis = ZDivide.My.MyProject.Forms.Ergebnis
+        f.Show()
+        Dim t = Now.AddSeconds(20)
+        Do Until f.blnAlteErgebnisseSindGeladen Or Now > t
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Friend Sub ErgebnisSchliessen()
+        ZDivide.My.MyProject.Forms.Ergebnis = Nothing
+    End Sub
+
+    ''' <summary>Leaves a Kreis training with these entries in the training window, as a training does.</summary>
+    Friend Function KreisTraining(start As Date, ParamArray rt() As Short) As ZDivideMain
+        ZDivide.My.MyProject.Forms.ZDivideMain = Nothing
+        Dim z As ZDivideMain = ZDivide.My.MyProject.Forms.ZDivideMain
+        z.UserName = "Tester"
+        z.StartZeit = start
+        z.TrainingsZeitspanne = TimeSpan.FromMinutes(2)
+        z.AufgabeLinks = "z"c : z.AufgabeMitte = "k"c : z.AufgabeRechts = "t"c
+        z.KreisTraining = True
+        z.KreisRTFeld = rt
+        z.KreisTempoFeld = Array.ConvertAll(rt, Function(x) 3000S)
+        z.AnzahlKreis = rt.Length + 5
+        z.KreisRichtige = rt.Where(Function(x) x > 0).Count()
+        z.KreisFehler = rt.Where(Function(x) x < 0).Count()
+        z.KreisAuslassungen = rt.Where(Function(x) x = 0).Count()
+        ZDivide.My.MyProject.Forms.Hauptformular.TrainingStart = True
+        Return z
+    End Function
+End Module
