@@ -52,6 +52,8 @@ Public Class Hilfen
 
     Friend Shared Sub Schliessen()
         ZDivide.My.MyProject.Forms.Hauptformular = Nothing
+        ZDivide.My.MyProject.Forms.ZDivideMain = Nothing
+        ZDivide.My.MyProject.Forms.Ergebnis = Nothing
     End Sub
 End Class
 
