@@ -295,6 +295,78 @@ Partial Public Class Ergebnis
         txtZieleProMinute.Text = Format(sngZieleProMinute.Sum(), "0.00")
         txtGesamtPunkte.Text = Format(sngPunkte.Sum(), "0.00")
         txtAdaptivität.Text = Choose(shtAdaptivität + 1, "keine", "global", "spezifisch")
+
+        EinzelPunkteBilden(shtTempRTFelderFeld(4), ptsLU_RT, ptsLU_F, ptsLU_A)
+        EinzelPunkteBilden(shtTempRTFelderFeld(5), ptsMU_RT, ptsMU_F, ptsMU_A)
+        EinzelPunkteBilden(shtTempRTFelderFeld(6), ptsRU_RT, ptsRU_F, ptsRU_A)
+        EinzelPunkteBilden(shtTempRTFelderFeld(7), ptsTon_RT, ptsTon_F, ptsTon_A)
+        picEinzelTraining.Invalidate()
     End Sub
+
+#Region " Einzeltraining und Navigation"
+    ''' <summary>
+    ''' Chart points of one slot's entries: entry k of n lies at X_Null + (k + 1) / n * 620; a
+    ''' correct time at Y_Null - time / 20 (1 s = 50 px), an error as a small square just above the
+    ''' axis, an omission just below.
+    ''' </summary>
+    Private Sub EinzelPunkteBilden(ByVal shtFeld() As Short, ByRef ptsRT() As PointF, ByRef ptsF() As RectangleF, ByRef ptsA() As RectangleF)
+        Dim lstRT As New List(Of PointF), lstF As New List(Of RectangleF), lstA As New List(Of RectangleF)
+        For k As Integer = 0 To shtFeld.Length - 1
+            Dim sngX As Single = X_Null + CSng((k + 1) / shtFeld.Length * 620)
+            If shtFeld(k) > 0 Then
+                lstRT.Add(New PointF(sngX, Y_Null - shtFeld(k) / 20.0F))
+            ElseIf shtFeld(k) < 0 Then
+                lstF.Add(New RectangleF(sngX - 2, Y_Null - 7, 4, 4))
+            Else
+                lstA.Add(New RectangleF(sngX - 2, Y_Null + 3, 4, 4))
+            End If
+        Next
+        ptsRT = lstRT.ToArray()
+        ptsF = lstF.ToArray()
+        ptsA = lstA.ToArray()
+    End Sub
+
+    Private Sub picEinzelTraining_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles picEinzelTraining.Paint
+        If amtTrainingsdaten.Count = 0 Or ptsLU_RT Is Nothing Then Exit Sub
+        Dim g As Graphics = e.Graphics
+        Dim intDauer As Integer = amtTrainingsdaten(lngTrainingsDatumIndex).TrainingsDauer
+        Using fntAchse As New Font("Arial", 8)
+            g.DrawLine(Pens.Black, X_Null, Y_Null, X_Null + 620, Y_Null)
+            For intMinute As Integer = 1 To intDauer \ 60000
+                Dim sngX As Single = X_Null + CSng(intMinute * 60000.0 / intDauer * 620)
+                g.DrawLine(Pens.Black, sngX, Y_Null - 5, sngX, Y_Null + 5)
+                g.DrawString(CStr(intMinute), fntAchse, Brushes.Black, sngX - 5, Y_Null + 8)
+            Next
+        End Using
+        For Each objReihe In {New Object() {ptsLU_RT, ptsLU_F, ptsLU_A, Color.Red}, New Object() {ptsMU_RT, ptsMU_F, ptsMU_A, Color.Blue},
+                              New Object() {ptsRU_RT, ptsRU_F, ptsRU_A, Color.Orange}, New Object() {ptsTon_RT, ptsTon_F, ptsTon_A, Color.YellowGreen}}
+            Dim ptsRT() As PointF = objReihe(0)
+            Using penReihe As New Pen(CType(objReihe(3), Color), 1), brsReihe As New SolidBrush(objReihe(3))
+                If ptsRT.Length > 1 Then g.DrawLines(penReihe, ptsRT)
+                For Each ptRT As PointF In ptsRT
+                    g.FillEllipse(brsReihe, ptRT.X - 2, ptRT.Y - 2, 4, 4)
+                Next
+                If CType(objReihe(1), RectangleF()).Length > 0 Then g.FillRectangles(brsReihe, CType(objReihe(1), RectangleF()))
+                If CType(objReihe(2), RectangleF()).Length > 0 Then g.FillRectangles(brsReihe, CType(objReihe(2), RectangleF()))
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' First, last, one back, one on, 25 back and 25 on, kept within the list; the tab and the
+    ''' summary tabs show that training.
+    ''' </summary>
+    Private Sub btnNavigation_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnErstesTraining.Click, btnLetztesTraining.Click, btnZurück.Click, btnVor.Click, btnBigStepMinus.Click, btnBigStepPlus.Click
+        Dim lngIndex As Long = lngTrainingsDatumIndex
+        If sender Is btnErstesTraining Then lngIndex = 0
+        If sender Is btnLetztesTraining Then lngIndex = amtTrainingsdaten.Count - 1
+        If sender Is btnZurück Then lngIndex -= 1
+        If sender Is btnVor Then lngIndex += 1
+        If sender Is btnBigStepMinus Then lngIndex -= intBigStepMinus
+        If sender Is btnBigStepPlus Then lngIndex += intBigStepPlus
+        TrainingAnzeigen(Math.Max(0, Math.Min(amtTrainingsdaten.Count - 1, lngIndex)))
+        TextErgebnisseAnzeigen()
+    End Sub
+#End Region
 
 End Class

@@ -50,6 +50,30 @@ Partial Public Class Ergebnis
         AktuelleReaktionZeichenPrintOut = -1
         AktuelleZeilePrintOut = -1
     End Sub
+
+    ''' <summary>
+    ''' One page of the protocol: a header line, then the lines of txtErgebnis from
+    ''' AktuelleZeilePrintOut on (-1 means from the start), long lines wrapped, as many as fit.
+    ''' </summary>
+    Private Sub DruckDokTraining_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles DruckDokTraining.PrintPage
+        Dim strZeilen() As String = txtErgebnis.Lines
+        Dim rctRand As Rectangle = e.MarginBounds
+        Dim sngY As Single = rctRand.Top
+        If AktuelleZeilePrintOut < 0 Then AktuelleZeilePrintOut = 0
+        Using fntText As New Font("Arial", 10), fntKopf As New Font("Arial", 10, FontStyle.Bold)
+            e.Graphics.DrawString("Z-Divide - " & strUserName & " - " & datStartzeit.ToString("g") & " - Seite " & SeiteNr, fntKopf, Brushes.Black, rctRand.Left, sngY)
+            sngY += 2 * fntKopf.GetHeight(e.Graphics)
+            Do While AktuelleZeilePrintOut < strZeilen.Length
+                Dim sizZeile As SizeF = e.Graphics.MeasureString(strZeilen(AktuelleZeilePrintOut) & " ", fntText, rctRand.Width)
+                If sngY + sizZeile.Height > rctRand.Bottom And sngY > rctRand.Top + 2 * fntKopf.GetHeight(e.Graphics) Then Exit Do
+                e.Graphics.DrawString(strZeilen(AktuelleZeilePrintOut), fntText, Brushes.Black, New RectangleF(rctRand.Left, sngY, rctRand.Width, sizZeile.Height))
+                sngY += sizZeile.Height
+                AktuelleZeilePrintOut += 1
+            Loop
+        End Using
+        SeiteNr += 1
+        e.HasMorePages = AktuelleZeilePrintOut < strZeilen.Length
+    End Sub
 #End Region
 
 #Region " Grössenanpassung"

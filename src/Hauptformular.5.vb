@@ -275,6 +275,15 @@ Partial Public Class Hauptformular
         blnHauptformularIstGeladen = True
     End Sub
 
+    ''' <summary>
+    ''' The results of the user in cboUsername, without a training.
+    ''' </summary>
+    Private Sub btnErgebnisseAnzeigen_Click(sender As Object, e As EventArgs) Handles btnErgebnisseAnzeigen.Click
+        TrainingStart = False
+        Ergebnis.ShowDialog()
+        Ergebnis.Dispose()
+    End Sub
+
     Private Sub btnInstruktion_Click(sender As Object, e As EventArgs) Handles btnInstruktion.Click
 
         Instruktion.ShowDialog()
