@@ -10,6 +10,13 @@ Partial Public Class Hauptformular
 
     Private WithEvents myDriveWatcher As DriveChangeWatcher
 
+    ''' <summary>
+    ''' A change of drives starts a new key search once the timer has run out.
+    ''' </summary>
+    Private Sub myDriveWatcher_DrivesChanged(sender As Object, e As EventArgs) Handles myDriveWatcher.DrivesChanged
+        timHardlockReSearch.Start()
+    End Sub
+
 #End Region
 
 #Region "Allgemeine Verwendungszwecke"

@@ -272,6 +272,7 @@ Partial Public Class Hauptformular
         If blnLogFileMode = True Then LogFile_Speichern(SysUserSessionID & stwTestStopWatch.ElapsedMilliseconds.ToString("00000") & strFeedbackText & vbNewLine)
         NamenOptionenDatei_Laden()
 
+        myDriveWatcher = New DriveChangeWatcher
         blnHauptformularIstGeladen = True
     End Sub
 

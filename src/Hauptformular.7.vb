@@ -659,4 +659,45 @@ Partial Public Class Hauptformular
 
 #End Region
 
+#Region "Speicherpfad, Protokoll und Benutzerzahl"
+    ''' <summary>
+    ''' Folder box and button serve only the alternate choice. Once the form is loaded, the choice
+    ''' goes into the registry values that Load reads, and the save folder is resolved anew.
+    ''' </summary>
+    Private Sub rbtSavePath_CheckedChanged(sender As Object, e As EventArgs) Handles rbtUseAlternateSavePath.CheckedChanged, rbtUseStandardSavePath.CheckedChanged
+        txtAlternateSavePath.Enabled = rbtUseAlternateSavePath.Checked
+        btnSelectSavePath.Enabled = rbtUseAlternateSavePath.Checked
+        If blnHauptformularIstGeladen Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Z-Neuro-Tools\Z-Divide", "UseAlternateSavePath", If(rbtUseAlternateSavePath.Checked, "1", "0"))
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Z-Neuro-Tools\Z-Divide", "AlternateSavePath", Trim(txtAlternateSavePath.Text))
+            MainSavePath_Prüfen_und_Erstellen()
+        End If
+    End Sub
+
+    Private Sub btnSelectSavePath_Click(sender As Object, e As EventArgs) Handles btnSelectSavePath.Click
+        If FolderBrowserDialogSavePath.ShowDialog() = DialogResult.OK Then
+            txtAlternateSavePath.Text = FolderBrowserDialogSavePath.SelectedPath
+            rbtUseAlternateSavePath.Checked = True
+            rbtSavePath_CheckedChanged(sender, e)
+        End If
+    End Sub
+
+    Private Sub chkLogFile_CheckedChanged(sender As Object, e As EventArgs) Handles chkLogFile.CheckedChanged
+        blnLogFileMode = chkLogFile.Checked
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Z-Neuro-Tools\Z-Divide", "UseLogFile", If(chkLogFile.Checked, "1", "0"))
+    End Sub
+
+    Private Sub btnLogFileOeffnen_Click(sender As Object, e As EventArgs) Handles btnLogFileOeffnen.Click
+        If File.Exists(strMainSavePath & "ZDivide.log") Then
+            Process.Start(strMainSavePath & "ZDivide.log")
+        Else
+            MsgBox("Es gibt noch keine Protokoll-Datei in " & strMainSavePath, MsgBoxStyle.Information, "Protokoll öffnen")
+        End If
+    End Sub
+
+    Private Sub updMaxUsers_ValueChanged(sender As Object, e As EventArgs) Handles updMaxUsers.ValueChanged
+        intUserMaximalMenge = CInt(updMaxUsers.Value)
+    End Sub
+#End Region
+
 End Class

@@ -565,6 +565,50 @@ Partial Public Class Hauptformular
         lblSystemKey.Text = Strings.Left(strZiffern, 3) & "." & Mid(strZiffern, 4, 4) & "." & Mid(strZiffern, 8, 4)
     End Sub
 
+    Private Sub btnCopyrightLizenzInfo_Click(sender As Object, e As EventArgs) Handles btnCopyrightLizenzInfo.Click
+        MsgBox(My.Application.Info.Title & vbCrLf & "Version: " & My.Application.Info.Version.ToString(3) & vbCrLf & My.Application.Info.Copyright & vbCrLf & vbCrLf &
+               "Lizenz-Typ: " & lblLizenztyp.Text & vbCrLf & lblLabelSystemKey.Text & " " & lblSystemKey.Text, MsgBoxStyle.Information, "Programm- und Lizenzinfos")
+    End Sub
+
+    ''' <summary>
+    ''' Takes a typed product key (spaces and dashes dropped, 25 characters); only a key that fits
+    ''' the system key unlocks the full version and is stored at once.
+    ''' </summary>
+    Private Sub btnProdSysKey_Eingeben_Click(sender As Object, e As EventArgs) Handles btnProdSysKey_Eingeben.Click
+        Dim strEingabe As String = Replace(Replace(Trim(InputBox("Produkt-Schlüssel (fünf Gruppen zu fünf Zeichen):", "Produkt-Schlüssel eingeben")), " ", ""), "-", "")
+        Dim strBisher() As String = strProductSystemKey
+        If strEingabe = "" Then Exit Sub
+
+        If Len(strEingabe) = 25 Then
+            strProductSystemKey = {Mid(strEingabe, 1, 5), "-", Mid(strEingabe, 6, 5), "-", Mid(strEingabe, 11, 5), "-", Mid(strEingabe, 16, 5), "-", Mid(strEingabe, 21, 5)}
+            If ProdSysKey_Prüfen(True) Then
+                blnVollversion = True
+                blnNewInputKey = True
+                lblProdSysKey.Text = UCase(Strings.Join(strProductSystemKey, " "))
+                lblProdSysKey.Visible = True
+                Label9.Visible = True
+                SwitchToVollversion()
+                TrainPC_Config_Speichern(strMainSavePath)
+                Exit Sub
+            End If
+        End If
+        strProductSystemKey = strBisher
+        MsgBox("Der Produkt-Schlüssel passt nicht zum System-Schlüssel " & lblSystemKey.Text & ".", MsgBoxStyle.Exclamation, "Produkt-Schlüssel")
+    End Sub
+
+    Private Sub btnStickBindung_Click(sender As Object, e As EventArgs) Handles btnStickBindung.Click
+        If blnKorrekterHardlockAngeschlossen Then
+            TrainPC_Config_Speichern(strConfigPfad)
+        Else
+            MsgBox("Es ist kein Z-Divide-Stick angeschlossen.", MsgBoxStyle.Exclamation, "USB-Stick-Bindung")
+        End If
+    End Sub
+
+    Private Sub timHardlockReSearch_Tick(sender As Object, e As EventArgs) Handles timHardlockReSearch.Tick
+        timHardlockReSearch.Stop()
+        ZKeySearchNCheck()
+    End Sub
+
     ''' <summary>
     ''' Checks a product key of five groups of five characters against the groups that belong to
     ''' the system key in lblSystemKey. False checks the groups taken from the key list into
