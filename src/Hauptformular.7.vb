@@ -700,4 +700,50 @@ Partial Public Class Hauptformular
     End Sub
 #End Region
 
+#Region "Updates"
+    ''' <summary>
+    ''' Worker thread: reads the update list at My.Settings.UpdateAdresse (the newest version on its
+    ''' first line, then one file name a line, beside the list) and downloads the files of a newer
+    ''' version into "Updates" below strMainSavePath. The outcome goes into UpdateStatus.
+    ''' </summary>
+    Private Sub bgwCheckUpdates_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles bgwCheckUpdates.DoWork
+        Try
+            Dim uriListe As New Uri(My.Settings.UpdateAdresse)
+            Using wclUpdate As New Net.WebClient
+                Dim strZeilen() As String = wclUpdate.DownloadString(uriListe).Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                If New Version(Trim(strZeilen(0))) <= Reflection.Assembly.GetExecutingAssembly().GetName().Version Then
+                    UpdateStatus = UpdateStatusBereitsAllesAktuell
+                ElseIf strZeilen.Length = 1 Then
+                    UpdateStatus = UpdateStatusUpdatesVorhanden
+                Else
+                    Dim intGeladen As Integer
+                    Directory.CreateDirectory(strMainSavePath & "Updates")
+                    For Each strDatei As String In strZeilen.Skip(1)
+                        Try
+                            wclUpdate.DownloadFile(New Uri(uriListe, Trim(strDatei)), strMainSavePath & "Updates\" & Path.GetFileName(Trim(strDatei)))
+                            intGeladen += 1
+                        Catch ex As Exception
+                        End Try
+                    Next
+                    UpdateStatus = If(intGeladen = strZeilen.Length - 1, UpdateStatusAlleUpdatesInstalliert, UpdateStatusMancheUpdatesInstalliert)
+                End If
+            End Using
+        Catch ex As Exception
+            UpdateStatus = UpdateStatusProgrammFehler
+        End Try
+    End Sub
+
+    Private Sub bgwCheckUpdates_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bgwCheckUpdates.RunWorkerCompleted
+        lblUpdateInfo.Text = {"Update-Status unbekannt", "Update-Prüfung fehlgeschlagen", "Das Programm ist aktuell", "Updates vorhanden",
+                              "Einige Updates wurden installiert", "Alle Updates wurden installiert"}(UpdateStatus)
+    End Sub
+
+    Private Sub lblLinkUpdatesManuell_Click(sender As Object, e As EventArgs) Handles lblLinkUpdatesManuell.Click
+        If Not bgwCheckUpdates.IsBusy Then
+            lblUpdateInfo.Text = "Suche nach Updates ..."
+            bgwCheckUpdates.RunWorkerAsync()
+        End If
+    End Sub
+#End Region
+
 End Class
