@@ -173,7 +173,8 @@ Partial Public Class Ergebnis
                         If intAnzahl < 0 Or stmDatei.Length - stmDatei.Position < 2L * intAnzahl Then Exit Do
                         stmDatei.Seek(2L * intAnzahl, IO.SeekOrigin.Current)
 
-                        Dim bytTyp(7), shtWert(7), shtMaximum(7) As Short
+                        Dim bytTyp(7) As Byte
+                        Dim shtWert(7), shtMaximum(7) As Short
                         Dim intDateiPos(7) As Integer
                         Dim sngPkte(7), sngQual(7) As Single
                         If bytSlot < 1 Or bytSlot > 7 Then Continue Do

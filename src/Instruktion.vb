@@ -13,6 +13,7 @@ Public Class Instruktion
         Me.txtInstruktion.Location = New System.Drawing.Point(12, 12)
         Me.txtInstruktion.Multiline = True
         Me.txtInstruktion.ReadOnly = True
+        Me.txtInstruktion.TabStop = False
         Me.txtInstruktion.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.txtInstruktion.Size = New System.Drawing.Size(460, 300)
         Me.txtInstruktion.Text = "Z-Divide trainiert die geteilte Aufmerksamkeit: bis zu vier Aufgaben laufen gleichzeitig. Reagieren Sie so schnell wie möglich, sobald eine Aufgabe ihr Ziel zeigt, und nur dann." & vbCrLf & vbCrLf &
