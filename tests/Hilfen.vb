@@ -44,6 +44,22 @@ Public Class Hilfen
         Return f
     End Function
 
+    ''' <summary>Runs aktion while a timer answers every dialog that comes up; returns their captions.</summary>
+    Friend Shared Function MitDialogen(aktion As Action, beantworten As Action(Of Form)) As List(Of String)
+        Dim gesehen As New List(Of String)
+        Using tim As New Timer With {.Interval = 20}
+            AddHandler tim.Tick, Sub()
+                                     For Each d In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToList()
+                                         gesehen.Add(d.Text)
+                                         beantworten(d)
+                                     Next
+                                 End Sub
+            tim.Start()
+            aktion()
+        End Using
+        Return gesehen
+    End Function
+
     Friend Shared ReadOnly Property Haupt As Hauptformular
         Get
             Return ZDivide.My.MyProject.Forms.Hauptformular

@@ -44,6 +44,21 @@ Public Class NavigationTests
     End Sub
 
     <Test>
+    Public Sub Ergebnisse_Knopf_zeigt_die_Trainings_des_Benutzers()
+        ErgebnisseÖffnen(2)
+        ErgebnisSchliessen()
+        Dim strGesehen As String = ""
+        Hilfen.MitDialogen(Sub() Hilfen.Haupt.btnErgebnisseAnzeigen.PerformClick(),
+                           Sub(d)
+                               Dim e = CType(d, Ergebnis)
+                               If Not e.blnAlteErgebnisseSindGeladen Then Exit Sub
+                               strGesehen = e.lblZusfassName.Text & "; " & e.txtGesamtZahlTrainings.Text & "; " & e.txtTrainingsNr.Text & "; " & e.cmdNochmal.Enabled
+                               e.cmdEnde.PerformClick()
+                           End Sub)
+        Assert.That(strGesehen, [Is].EqualTo("Benutzer: Tester; 2; 2; False"))
+    End Sub
+
+    <Test>
     Public Sub Druck_verteilt_das_Protokoll_auf_Seiten()
         Dim f = ErgebnisseÖffnen(1)
         f.txtErgebnis.Text = String.Join(vbCrLf, Enumerable.Range(1, 130).Select(Function(i) "Zeile " & i))

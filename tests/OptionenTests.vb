@@ -1,21 +1,5 @@
 Public Class OptionenTests
 
-    ''' <summary>Runs aktion while a timer answers every dialog that comes up; returns their captions.</summary>
-    Private Shared Function MitDialogen(aktion As Action, beantworten As Action(Of Form)) As List(Of String)
-        Dim gesehen As New List(Of String)
-        Using tim As New Timer With {.Interval = 20}
-            AddHandler tim.Tick, Sub()
-                                     For Each d In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToList()
-                                         gesehen.Add(d.Text)
-                                         beantworten(d)
-                                     Next
-                                 End Sub
-            tim.Start()
-            aktion()
-        End Using
-        Return gesehen
-    End Function
-
     Private Shared Function Eingabe(text As String) As Action(Of Form)
         Return Sub(d)
                    Dim felder = d.Controls.OfType(Of TextBox)().ToList()
@@ -31,7 +15,7 @@ Public Class OptionenTests
     Private Shared Sub AbgebrochenesTraining()
         Dim z As ZDivideMain = ZDivide.My.MyProject.Forms.ZDivideMain
         AddHandler z.Shown, Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(z, {New KeyEventArgs(Keys.Escape)})
-        MitDialogen(Sub() Hilfen.Haupt.cmdStartTraining.PerformClick(), Sub(d) If TypeOf d Is Ergebnis AndAlso CType(d, Ergebnis).blnAlteErgebnisseSindGeladen Then CType(d, Ergebnis).cmdNochmal.PerformClick())
+        Hilfen.MitDialogen(Sub() Hilfen.Haupt.cmdStartTraining.PerformClick(), Sub(d) If TypeOf d Is Ergebnis AndAlso CType(d, Ergebnis).blnAlteErgebnisseSindGeladen Then CType(d, Ergebnis).cmdNochmal.PerformClick())
     End Sub
 
     <Test>
@@ -89,7 +73,7 @@ Public Class OptionenTests
         Dim f = Hilfen.Starten()
         f.tabOptionen.SelectedTab = f.btnProdSysKey_Eingeben.Parent.Parent
         For Each fall In {("ABCDE-FGHJK-LMNPQ-RSTUV-WXYZ2", 2), ("ABCDE-FGHJK", 2), ("", 1)}
-            Dim dialoge = MitDialogen(Sub() f.btnProdSysKey_Eingeben.PerformClick(), Eingabe(fall.Item1))
+            Dim dialoge = Hilfen.MitDialogen(Sub() f.btnProdSysKey_Eingeben.PerformClick(), Eingabe(fall.Item1))
             Assert.That(dialoge.Count, [Is].EqualTo(fall.Item2), fall.Item1 & ": " & String.Join(", ", dialoge))
             Assert.That(f.blnVollversion, [Is].False)
             Assert.That(f.lblLizenztyp.Text, [Is].EqualTo("Shareware"))
