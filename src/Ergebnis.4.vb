@@ -286,13 +286,14 @@ Partial Public Class Ergebnis
         txtDatum.Text = datZeitpunkt.ToShortDateString
         txtStartzeit.Text = datZeitpunkt.ToLongTimeString
         txtDauer.Text = Int(intDauer / 60000) & " Min " & Format(Int((intDauer Mod 60000) / 1000), "00") & " Sek"
+        Dim intSummeRichtige As Integer = intRichtige.Sum()
         txtReizeGesamt.Text = intReizeGesamt.Sum()
-        txtRichtigeReaktionen.Text = intRichtige.Sum()
+        txtRichtigeReaktionen.Text = intSummeRichtige
         txtFehler.Text = intFehler.Sum()
         txtAuslassungen.Text = intAuslassungen.Sum()
-        txtGesamtRT.Text = If(intRichtige.Sum() > 0, CStr(CInt(dblSummeRT / intRichtige.Sum())), "-")
+        txtGesamtRT.Text = If(intSummeRichtige > 0, CStr(CInt(dblSummeRT / intSummeRichtige)), "-")
         txtReizintervall.Text = If(intAufgaben > 0, CStr(intSummeIntervall \ intAufgaben), "-")
-        txtZieleGesamt.Text = intRichtige.Sum() + intAuslassungen.Sum()
+        txtZieleGesamt.Text = intSummeRichtige + intAuslassungen.Sum()
         txtZieleProMinute.Text = Format(sngZieleProMinute.Sum(), "0.00")
         txtGesamtPunkte.Text = Format(sngPunkte.Sum(), "0.00")
         txtAdaptivität.Text = Choose(shtAdaptivität + 1, "keine", "global", "spezifisch")

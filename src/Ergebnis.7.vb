@@ -63,9 +63,10 @@ Partial Public Class Ergebnis
         Using fntText As New Font("Arial", 10), fntKopf As New Font("Arial", 10, FontStyle.Bold)
             e.Graphics.DrawString("Z-Divide - " & strUserName & " - " & datStartzeit.ToString("g") & " - Seite " & SeiteNr, fntKopf, Brushes.Black, rctRand.Left, sngY)
             sngY += 2 * fntKopf.GetHeight(e.Graphics)
+            Dim sngTextBeginn As Single = sngY
             Do While AktuelleZeilePrintOut < strZeilen.Length
                 Dim sizZeile As SizeF = e.Graphics.MeasureString(strZeilen(AktuelleZeilePrintOut) & " ", fntText, rctRand.Width)
-                If sngY + sizZeile.Height > rctRand.Bottom And sngY > rctRand.Top + 2 * fntKopf.GetHeight(e.Graphics) Then Exit Do
+                If sngY + sizZeile.Height > rctRand.Bottom And sngY > sngTextBeginn Then Exit Do
                 e.Graphics.DrawString(strZeilen(AktuelleZeilePrintOut), fntText, Brushes.Black, New RectangleF(rctRand.Left, sngY, rctRand.Width, sizZeile.Height))
                 sngY += sizZeile.Height
                 AktuelleZeilePrintOut += 1

@@ -60,6 +60,43 @@ Public Class Hilfen
         Return gesehen
     End Function
 
+    ''' <summary>
+    ''' Runs a training from the main window's Start button: einstellen runs when the training
+    ''' window is shown, während on every tick of a 10 ms timer while it trains; when the results
+    ''' window is up, auslesen takes what the test needs and "Nochmal trainieren" closes it.
+    ''' </summary>
+    Friend Shared Function Trainieren(Of T)(einstellen As Action(Of ZDivideMain), während As Action(Of ZDivideMain), auslesen As Func(Of ZDivideMain, Ergebnis, T)) As T
+        Dim z As ZDivideMain = ZDivide.My.MyProject.Forms.ZDivideMain
+        Dim wert As T
+        AddHandler z.Shown, Sub() einstellen(z)
+        Dim stw = Stopwatch.StartNew()
+        Using tim As New Timer With {.Interval = 10}
+            AddHandler tim.Tick, Sub()
+                                     Dim e = Application.OpenForms.OfType(Of Ergebnis)().FirstOrDefault()
+                                     If stw.ElapsedMilliseconds > 20000 Then
+                                         tim.Stop()
+                                         For Each offen In Application.OpenForms.OfType(Of Form)().Where(Function(x) TypeOf x Is Ergebnis Or TypeOf x Is ZDivideMain).ToList()
+                                             offen.Close()
+                                         Next
+                                     ElseIf e IsNot Nothing AndAlso e.Visible AndAlso e.blnAlteErgebnisseSindGeladen Then
+                                         tim.Stop()
+                                         wert = auslesen(z, e)
+                                         e.cmdNochmal.PerformClick()
+                                     ElseIf z.Visible Then
+                                         während(z)
+                                     End If
+                                 End Sub
+            tim.Start()
+            Hilfen.Haupt.cmdStartTraining.PerformClick()
+        End Using
+        If stw.ElapsedMilliseconds > 20000 Then Assert.Fail("Training nicht beendet")
+        Return wert
+    End Function
+
+    Friend Shared Sub Taste(z As ZDivideMain, k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(z, {New KeyEventArgs(k)})
+    End Sub
+
     Friend Shared ReadOnly Property Haupt As Hauptformular
         Get
             Return ZDivide.My.MyProject.Forms.Hauptformular

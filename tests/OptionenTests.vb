@@ -13,9 +13,8 @@ Public Class OptionenTests
     End Function
 
     Private Shared Sub AbgebrochenesTraining()
-        Dim z As ZDivideMain = ZDivide.My.MyProject.Forms.ZDivideMain
-        AddHandler z.Shown, Sub() GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(z, {New KeyEventArgs(Keys.Escape)})
-        Hilfen.MitDialogen(Sub() Hilfen.Haupt.cmdStartTraining.PerformClick(), Sub(d) If TypeOf d Is Ergebnis AndAlso CType(d, Ergebnis).blnAlteErgebnisseSindGeladen Then CType(d, Ergebnis).cmdNochmal.PerformClick())
+        Hilfen.Trainieren(Sub(z) Hilfen.Taste(z, Keys.Escape), Sub(z)
+                                                                 End Sub, Function(z, e) 0)
     End Sub
 
     <Test>

@@ -1,43 +1,4 @@
-Imports System.Reflection
-
 Public Class TrainingTests
-
-    ''' <summary>
-    ''' Runs a training from the main window's Start button: einstellen runs when the training
-    ''' window is shown, während on every tick of a 10 ms timer while it trains; when the results
-    ''' window is up, auslesen takes what the test needs and "Nochmal trainieren" closes it.
-    ''' </summary>
-    Private Function Trainieren(Of T)(einstellen As Action(Of ZDivideMain), während As Action(Of ZDivideMain), auslesen As Func(Of ZDivideMain, Ergebnis, T)) As T
-        Dim z As ZDivideMain = ZDivide.My.MyProject.Forms.ZDivideMain
-        Dim wert As T
-        AddHandler z.Shown, Sub() einstellen(z)
-        Dim stw = Stopwatch.StartNew()
-        Using tim As New Timer With {.Interval = 10}
-            AddHandler tim.Tick, Sub()
-                                     Dim e = Application.OpenForms.OfType(Of Ergebnis)().FirstOrDefault()
-                                     If stw.ElapsedMilliseconds > 20000 Then
-                                         tim.Stop()
-                                         For Each offen In Application.OpenForms.OfType(Of Form)().Where(Function(x) TypeOf x Is Ergebnis Or TypeOf x Is ZDivideMain).ToList()
-                                             offen.Close()
-                                         Next
-                                     ElseIf e IsNot Nothing AndAlso e.Visible AndAlso e.blnAlteErgebnisseSindGeladen Then
-                                         tim.Stop()
-                                         wert = auslesen(z, e)
-                                         e.cmdNochmal.PerformClick()
-                                     ElseIf z.Visible Then
-                                         während(z)
-                                     End If
-                                 End Sub
-            tim.Start()
-            Hilfen.Haupt.cmdStartTraining.PerformClick()
-        End Using
-        If stw.ElapsedMilliseconds > 20000 Then Assert.Fail("Training nicht beendet")
-        Return wert
-    End Function
-
-    Private Shared Sub Taste(z As ZDivideMain, k As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(z, {New KeyEventArgs(k)})
-    End Sub
 
     ''' <summary>
     ''' Answers the first stimulus twice after verzögerung ms (a correct answer, then an error) and
@@ -49,8 +10,8 @@ Public Class TrainingTests
         Return Sub(z)
                    If anzahl(z) = 1 And Not stw.IsRunning Then stw.Start()
                    If stw.ElapsedMilliseconds >= verzögerung And Not gedrückt Then
-                       Taste(z, k)
-                       Taste(z, k)
+                       Hilfen.Taste(z, k)
+                       Hilfen.Taste(z, k)
                        gedrückt = True
                    End If
                End Sub
@@ -79,7 +40,7 @@ Public Class TrainingTests
     <Test>
     Public Sub Kreis_richtig_Fehler_Auslassung()
         NurAufgabe(Hilfen.Haupt.chkKreisTraining)
-        Dim erg = Trainieren(Sub(z)
+        Dim erg = Hilfen.Trainieren(Sub(z)
                                  z.TrainingsdauerGeplant = 2
                                  z.KreisWKeit = 1
                                  z.timKreisTakt.Interval = 400
@@ -92,7 +53,7 @@ Public Class TrainingTests
     <Test>
     Public Sub Zeichen_richtig_Fehler_Auslassung()
         NurAufgabe(Hilfen.Haupt.chkZeichenTraining)
-        Dim erg = Trainieren(Sub(z)
+        Dim erg = Hilfen.Trainieren(Sub(z)
                                  z.TrainingsdauerGeplant = 2
                                  z.ZeichenWKeit = 1
                                  z.timZeichenTakt.Interval = 400
@@ -104,7 +65,7 @@ Public Class TrainingTests
     <Test>
     Public Sub Ton_richtig_Fehler_Auslassung()
         NurAufgabe(Hilfen.Haupt.chkTonTraining)
-        Dim erg = Trainieren(Sub(z)
+        Dim erg = Hilfen.Trainieren(Sub(z)
                                  z.TrainingsdauerGeplant = 2
                                  z.TonWKeit = 1
                                  z.timTonTakt.Interval = 400
@@ -117,7 +78,7 @@ Public Class TrainingTests
     Public Sub Skala_richtig_Fehler_Auslassung()
         NurAufgabe(Hilfen.Haupt.chkSkalaTraining)
         ' a cycle of 1200 ms peaks after 600 ms, inside the yellow zone
-        Dim erg = Trainieren(Sub(z)
+        Dim erg = Hilfen.Trainieren(Sub(z)
                                  z.TrainingsdauerGeplant = 2
                                  z.SkalaWKeit = 1
                                  z.SkalaTempo = 1200
@@ -129,7 +90,7 @@ Public Class TrainingTests
     <Test>
     Public Sub Gewähltes_Intervall_erreicht_die_Takte()
         Hilfen.Haupt.rbtSekunden_5_0.Checked = True
-        Dim erg = Trainieren(Sub(z) Taste(z, Keys.Escape), Sub(z)
+        Dim erg = Hilfen.Trainieren(Sub(z) Hilfen.Taste(z, Keys.Escape), Sub(z)
                                                               End Sub,
                              Function(z, e) New Integer() {z.timKreisTakt.Interval, z.timKreisDauer.Interval, z.timZeichenTakt.Interval, z.timTonTakt.Interval, z.SkalaTempo})
         Assert.That(erg, [Is].EqualTo({5000, 4000, 5000, 5000, 5000}))
@@ -140,12 +101,12 @@ Public Class TrainingTests
         NurAufgabe(Hilfen.Haupt.chkKreisTraining)
         Hilfen.Haupt.rbtSekunden_Adaptiv.Checked = True
         Hilfen.Haupt.rbtSpezifischeAdaptivität.Checked = True
-        Dim erg = Trainieren(Sub(z)
+        Dim erg = Hilfen.Trainieren(Sub(z)
                                  z.TrainingsdauerGeplant = 1
                                  z.KreisWKeit = 1
                                  z.timKreisTakt.Interval = 500
                              End Sub, Sub(z)
-                                          If z.AnzahlKreis = 1 And z.KreisRichtige = 0 Then Taste(z, Keys.Down)
+                                          If z.AnzahlKreis = 1 And z.KreisRichtige = 0 Then Hilfen.Taste(z, Keys.Down)
                                       End Sub,
                              Function(z, e) New Integer() {z.Adaptivität, z.KreisRichtige, z.KreisTempoFeld(0), z.timKreisTakt.Interval})
         ' the interval was 500 ms at the answer; five scores of 100 shorten it to at least 1000 ms
@@ -159,7 +120,7 @@ Public Class TrainingTests
         f.chkTonTraining.Checked = False
         f.chkGlobalWKeit.Checked = False
         f.updKreisWKeit.Value = 7
-        Dim strErgebnisse As String = Trainieren(Sub(z) Taste(z, Keys.Escape), Sub(z)
+        Dim strErgebnisse As String = Hilfen.Trainieren(Sub(z) Hilfen.Taste(z, Keys.Escape), Sub(z)
                                                                                End Sub, Function(z, e) e.lblZusfassName.Text)
         Assert.That(strErgebnisse, [Is].EqualTo("Benutzer: Anna"))
         Assert.That(Directory.Exists(Hilfen.Ordner & "Results\Anna"), [Is].False)
