@@ -689,7 +689,12 @@ Partial Public Class Hauptformular
 
     Private Sub btnLogFileOeffnen_Click(sender As Object, e As EventArgs) Handles btnLogFileOeffnen.Click
         If File.Exists(strMainSavePath & "ZDivide.log") Then
-            Process.Start(strMainSavePath & "ZDivide.log")
+            Try
+                Process.Start(strMainSavePath & "ZDivide.log")
+            Catch ex As System.ComponentModel.Win32Exception
+                ' Mono cannot hand a document to the desktop; xdg-open can, given a plain full path.
+                Process.Start("xdg-open", """" & IO.Path.GetFullPath(strMainSavePath & "ZDivide.log") & """")
+            End Try
         Else
             MsgBox("Es gibt noch keine Protokoll-Datei in " & strMainSavePath, MsgBoxStyle.Information, "Protokoll öffnen")
         End If
