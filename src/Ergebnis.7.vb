@@ -13,6 +13,8 @@ Partial Public Class Ergebnis
 
     Private Sub btnDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDrucken.Click
         If DruckenDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            ' Mono's preview leaves its own controller on the document; print through the standard one.
+            DruckDokTraining.PrintController = New Printing.StandardPrintController
             DruckDokTraining.Print()
         End If
     End Sub
@@ -58,16 +60,19 @@ Partial Public Class Ergebnis
     Private Sub DruckDokTraining_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles DruckDokTraining.PrintPage
         Dim strZeilen() As String = txtErgebnis.Lines
         Dim rctRand As Rectangle = e.MarginBounds
+        ' Mono's printer graphics draw in points (1/72 inch), MarginBounds is in hundredths of an inch.
+        If Type.GetType("Mono.Runtime") IsNot Nothing And Not DruckDokTraining.PrintController.IsPreview Then rctRand = New Rectangle(rctRand.X * 0.72, rctRand.Y * 0.72, rctRand.Width * 0.72, rctRand.Height * 0.72)
         Dim sngY As Single = rctRand.Top
         If AktuelleZeilePrintOut < 0 Then AktuelleZeilePrintOut = 0
-        Using fntText As New Font("Arial", 10), fntKopf As New Font("Arial", 10, FontStyle.Bold)
+        ' NoClip: Mono's printer graphics clip away text drawn into a rectangle as tall as measured.
+        Using fntText As New Font("Arial", 10), fntKopf As New Font("Arial", 10, FontStyle.Bold), sfmZeile As New StringFormat(StringFormatFlags.NoClip)
             e.Graphics.DrawString("Z-Divide - " & strUserName & " - " & datStartzeit.ToString("g") & " - Seite " & SeiteNr, fntKopf, Brushes.Black, rctRand.Left, sngY)
             sngY += 2 * fntKopf.GetHeight(e.Graphics)
             Dim sngTextBeginn As Single = sngY
             Do While AktuelleZeilePrintOut < strZeilen.Length
                 Dim sizZeile As SizeF = e.Graphics.MeasureString(strZeilen(AktuelleZeilePrintOut) & " ", fntText, rctRand.Width)
                 If sngY + sizZeile.Height > rctRand.Bottom And sngY > sngTextBeginn Then Exit Do
-                e.Graphics.DrawString(strZeilen(AktuelleZeilePrintOut), fntText, Brushes.Black, New RectangleF(rctRand.Left, sngY, rctRand.Width, sizZeile.Height))
+                e.Graphics.DrawString(strZeilen(AktuelleZeilePrintOut), fntText, Brushes.Black, New RectangleF(rctRand.Left, sngY, rctRand.Width, sizZeile.Height), sfmZeile)
                 sngY += sizZeile.Height
                 AktuelleZeilePrintOut += 1
             Loop
