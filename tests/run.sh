@@ -10,4 +10,4 @@ if [ -n "$need" ]; then
 fi
 dotnet build -c Release -v q -nologo
 cd bin/Release/net48
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono nunit3-console.exe ZDivide.Tests.dll --inprocess --workers=0 --noheader "$@"
+ALSA_CONFIG_PATH="$(cd ../../../../stubs && pwd)/alsa-null.conf" MONO_IOMAP=all xvfb-run -a -s "-screen 0 1280x1024x24" mono nunit3-console.exe ZDivide.Tests.dll --inprocess --workers=0 --noheader "$@"
