@@ -417,8 +417,8 @@ Partial Public Class Hauptformular
 
                     ZDivideMain.picSkalaFeedback.Location = struct1PointRechtsKreis
                     ZDivideMain.picSkalaFeedback.Anchor = AnchorStyles.None
-                    ZDivideMain.picSkalaFeedback.Anchor = AnchorStyles.Bottom
-                    ZDivideMain.picSkalaFeedback.Anchor = AnchorStyles.Right
+                    ZDivideMain.picSkalaFeedback.Anchor = ZDivideMain.picSkalaFeedback.Anchor Or AnchorStyles.Bottom
+                    ZDivideMain.picSkalaFeedback.Anchor = ZDivideMain.picSkalaFeedback.Anchor Or AnchorStyles.Right
 
                 Case Else
 
@@ -428,8 +428,8 @@ Partial Public Class Hauptformular
 
                     ZDivideMain.picSkalaFeedback.Location = struct1PointLinkKreis
                     ZDivideMain.picSkalaFeedback.Anchor = AnchorStyles.None
-                    ZDivideMain.picSkalaFeedback.Anchor = AnchorStyles.Bottom
-                    ZDivideMain.picSkalaFeedback.Anchor = AnchorStyles.Left
+                    ZDivideMain.picSkalaFeedback.Anchor = ZDivideMain.picSkalaFeedback.Anchor Or AnchorStyles.Bottom
+                    ZDivideMain.picSkalaFeedback.Anchor = ZDivideMain.picSkalaFeedback.Anchor Or AnchorStyles.Left
 
             End Select
 
@@ -451,8 +451,8 @@ Partial Public Class Hauptformular
 
                     ZDivideMain.picKreisFeedback.Location = struct1PointLinkKreis
                     ZDivideMain.picKreisFeedback.Anchor = AnchorStyles.None
-                    ZDivideMain.picKreisFeedback.Anchor = AnchorStyles.Bottom
-                    ZDivideMain.picKreisFeedback.Anchor = AnchorStyles.Left
+                    ZDivideMain.picKreisFeedback.Anchor = ZDivideMain.picKreisFeedback.Anchor Or AnchorStyles.Bottom
+                    ZDivideMain.picKreisFeedback.Anchor = ZDivideMain.picKreisFeedback.Anchor Or AnchorStyles.Left
 
                 Case "r"
                     ZDivideMain.GruppeKreis.Location = struct1PointRechtsZeichen
@@ -460,8 +460,8 @@ Partial Public Class Hauptformular
 
                     ZDivideMain.picKreisFeedback.Location = struct1PointRechtsKreis
                     ZDivideMain.picKreisFeedback.Anchor = AnchorStyles.None
-                    ZDivideMain.picKreisFeedback.Anchor = AnchorStyles.Bottom
-                    ZDivideMain.picKreisFeedback.Anchor = AnchorStyles.Right
+                    ZDivideMain.picKreisFeedback.Anchor = ZDivideMain.picKreisFeedback.Anchor Or AnchorStyles.Bottom
+                    ZDivideMain.picKreisFeedback.Anchor = ZDivideMain.picKreisFeedback.Anchor Or AnchorStyles.Right
 
                 Case Else
                     ZDivideMain.GruppeKreis.Location = struct1PointMitteZeichen
@@ -487,8 +487,8 @@ Partial Public Class Hauptformular
 
                     ZDivideMain.picZeichenFeedback.Location = struct1PointLinkKreis
                     ZDivideMain.picZeichenFeedback.Anchor = AnchorStyles.None
-                    ZDivideMain.picZeichenFeedback.Anchor = AnchorStyles.Bottom
-                    ZDivideMain.picZeichenFeedback.Anchor = AnchorStyles.Left
+                    ZDivideMain.picZeichenFeedback.Anchor = ZDivideMain.picZeichenFeedback.Anchor Or AnchorStyles.Bottom
+                    ZDivideMain.picZeichenFeedback.Anchor = ZDivideMain.picZeichenFeedback.Anchor Or AnchorStyles.Left
 
                 Case "m"
                     ZDivideMain.GruppeZeichen.Location = struct1PointMitteZeichen
@@ -503,8 +503,8 @@ Partial Public Class Hauptformular
 
                     ZDivideMain.picZeichenFeedback.Location = struct1PointRechtsKreis
                     ZDivideMain.picZeichenFeedback.Anchor = AnchorStyles.None
-                    ZDivideMain.picZeichenFeedback.Anchor = AnchorStyles.Bottom
-                    ZDivideMain.picZeichenFeedback.Anchor = AnchorStyles.Right
+                    ZDivideMain.picZeichenFeedback.Anchor = ZDivideMain.picZeichenFeedback.Anchor Or AnchorStyles.Bottom
+                    ZDivideMain.picZeichenFeedback.Anchor = ZDivideMain.picZeichenFeedback.Anchor Or AnchorStyles.Right
 
             End Select
 

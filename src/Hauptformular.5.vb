@@ -45,7 +45,7 @@ Partial Public Class Hauptformular
         strUsername = Environment.UserName
 
         If Trim(strComputername) = "" Then strComputername = "ss"
-        If Trim(strUsername) = "" Then strComputername = "uu"
+        If Trim(strUsername) = "" Then strUsername = "uu"
         strLogFileBuffer = " **** Systemname: " & My.Computer.Name & " - Benutzername: " & Environment.UserName & " *** " & vbNewLine
         strFeedbackText = Now.Date & " - " & Now.ToLongTimeString & ": Start Load "
         If blnVerbooseMode = True Then
@@ -54,7 +54,7 @@ Partial Public Class Hauptformular
         If blnLogFileMode = True Then LogFile_Speichern(strLogFileBuffer & stwTestStopWatch.ElapsedMilliseconds.ToString("00000") & " ********** " & strFeedbackText & "  ********** " & vbNewLine & "Version: " & VersionsNummer.Major.ToString & "." & VersionsNummer.Minor.ToString & "." & VersionsNummer.Build.ToString & "." & VersionsNummer.Revision.ToString)
         ' The session prefix combines the first and last characters of the computer and user names
         ' with the random number. It tags each log line of this run.
-        SysUserSessionID = Strings.Left(strComputername, 1) & Strings.Right(strComputername, 1) & Strings.Left(strUsername, 1) & Strings.Right(strUsername, 1) & Format("000", intTempZufallsZahl) & " - "
+        SysUserSessionID = Strings.Left(strComputername, 1) & Strings.Right(strComputername, 1) & Strings.Left(strUsername, 1) & Strings.Right(strUsername, 1) & Format(intTempZufallsZahl, "000") & " - "
         intTempZufallsZahl = 0
         strTmpRegEntry = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Z-Neuro-Tools\Z-Divide", "AlternateSavePath", Nothing)
         strFeedbackText = " Registry-Eintrag alternativer Pfad: " & strTmpRegEntry
@@ -300,6 +300,7 @@ Partial Public Class Hauptformular
         Dim StrPuffer As String
         Dim strAccountZuVergleichen(0) As String
         Dim intAccountMenge(0) As Short
+        Dim ReadConfig As IO.StreamReader = Nothing
 
         ' Datei ZTrainer.cfg einlesen
         intTmpZähler = 0
@@ -309,7 +310,7 @@ Partial Public Class Hauptformular
             ' part in the comparison. Trim removes the padding before comparing.
             CurrentUser = Strings.Right("                          " & Environment.UserName, 26)
             If New IO.FileInfo(strMainSavePath & "ZTrainer.cfg").Exists Then
-                Dim ReadConfig As New IO.StreamReader(strMainSavePath & "ZTrainer.cfg")
+                ReadConfig = New IO.StreamReader(strMainSavePath & "ZTrainer.cfg")
                 Do Until ReadConfig.EndOfStream
                     StrPuffer = ReadConfig.ReadLine
                     ReDim Preserve strAccountZuVergleichen(intTmpZähler)
@@ -336,6 +337,8 @@ Partial Public Class Hauptformular
         Catch ex As Exception
 
 
+        Finally
+            If ReadConfig IsNot Nothing Then ReadConfig.Close()
         End Try
 
     End Sub
@@ -352,6 +355,7 @@ Partial Public Class Hauptformular
         Dim strAccountZuVergleichen(0) As String
         Dim intAccountMenge(0) As Short
         Dim CurrentUser As String = ""
+        Dim ReadConfig As IO.StreamReader = Nothing
 
         MainSavePath_Prüfen_und_Erstellen()
 
@@ -362,7 +366,7 @@ Partial Public Class Hauptformular
 
             If New IO.FileInfo(strMainSavePath & "ZTrainer.cfg").Exists Then
 
-                Dim ReadConfig As New IO.StreamReader(strMainSavePath & "ZTrainer.cfg")
+                ReadConfig = New IO.StreamReader(strMainSavePath & "ZTrainer.cfg")
                 Do Until ReadConfig.EndOfStream
                     strTmpPuffer1 = ReadConfig.ReadLine
                     ' Only lines longer than 75 characters are kept. A line written below is 66 +
@@ -423,6 +427,8 @@ Partial Public Class Hauptformular
             ' message, and the method exits without retrying.
             intTmpZähler = MsgBox("Konfigurationsinformationen können nicht gespeichert werden. Vermutlich wird das Programm aus einem Ordner heraus betrieben, für den kein Schreibzugriff besteht (Schreibschutz auf CD-ROM, fehlende Zugriffsrechte, ...). " & vbNewLine & "Kopieren sie das Programm in einen Ordner, für den Schreibrechte bestehen und versuchen sie es erneut." & vbNewLine & "Bestehen weiterhin Probleme wenden sie sich bitte an den Computeradministrator oder den Software-Hersteller.", MsgBoxStyle.Critical + MsgBoxStyle.MsgBoxSetForeground, "Speichern nicht möglich")
             Exit Sub
+        Finally
+            If ReadConfig IsNot Nothing Then ReadConfig.Close()
         End Try
     End Sub
 

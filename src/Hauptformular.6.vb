@@ -322,9 +322,10 @@ Partial Public Class Hauptformular
         Dim intI As Integer
         Dim intIndexLetztesTraining As Integer = 0
         Dim shtLetztesTrainingIDLastDone As Long
+        Dim strFilePath As FileStream = Nothing
         Try
 
-            Dim strFilePath As New FileStream(strMainSavePath & "Users.lst", FileMode.Open)
+            strFilePath = New FileStream(strMainSavePath & "Users.lst", FileMode.Open)
             Dim bnrSavePath As New BinaryReader(strFilePath)
             Dim shtTrainingsAnzahl As Int16
 
@@ -423,6 +424,8 @@ Partial Public Class Hauptformular
 
 
         Catch ex As Exception
+        Finally
+            If strFilePath IsNot Nothing Then strFilePath.Close()
         End Try
 
 

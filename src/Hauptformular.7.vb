@@ -12,12 +12,13 @@ Partial Public Class Hauptformular
         Dim bytTonTrainingsAufgabe As Byte
 
         Dim bytAdaptivität As Byte = 0
+        Dim uofsSchreibstrom As FileStream = Nothing
 
         Try
             Trainer_Config_Speichern()      'Programm-Konfiguration zuerst speichern
 
             'Öffnen bestehende Datei
-            Dim uofsSchreibstrom As New FileStream(strMainSavePath + "Users.lst", FileMode.OpenOrCreate)
+            uofsSchreibstrom = New FileStream(strMainSavePath + "Users.lst", FileMode.OpenOrCreate)
             Dim uobrLeseDatei As BinaryReader
             uobrLeseDatei = New BinaryReader(uofsSchreibstrom)
             If uobrLeseDatei.BaseStream.Length > 0 Then
@@ -273,6 +274,8 @@ Partial Public Class Hauptformular
             intI = MsgBox("Benutzername und Einstellungen können nicht gespeichert werden. Vermutlich wird das Programm aus einem Ordner heraus betrieben, für den kein Schreibzugriff besteht (Schreibschutz auf CD-ROM, fehlende Zugriffsrechte, ...). " & vbCrLf & _
                      "Kopieren sie das Programm in einen Ordner, für den Schreibrechte bestehen und versuchen sie es erneut." & vbCrLf & _
                      "Bestehen weiterhin Probleme wenden sie sich bitte an den Computeradministrator oder den Software-Hersteller.", MsgBoxStyle.Critical, "Speichern nicht möglich")
+        Finally
+            If uofsSchreibstrom IsNot Nothing Then uofsSchreibstrom.Close()
         End Try
     End Sub
 
@@ -335,7 +338,7 @@ Partial Public Class Hauptformular
                     strDateiPrüfPfad = strDateiPrüfPfad & "\"
                 End If
                 chrOrdner = New DirectoryInfo(strDateiPrüfPfad)
-                If Not chrOrdner.Exists Or DateiOrdner_Prüfen(strDateiPrüfPfad, strDateiPrüfPfad & "WriTestZ.tmp") < 1 Then
+                If Not chrOrdner.Exists OrElse DateiOrdner_Prüfen(strDateiPrüfPfad, strDateiPrüfPfad & "WriTestZ.tmp") < 1 Then
                     strDateiPrüfPfad = ""
                     rbtUseStandardSavePath.Checked = True
                 Else
