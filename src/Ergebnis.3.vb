@@ -598,9 +598,10 @@ Partial Public Class Ergebnis
         ' already rounded by CInt. For example, Kreis 500 ms with 10 correct and Ton 700 ms with
         ' 30 correct gives (5000 + 21000) / 40 = 650 ms. Tasks that did not run add nothing
         ' because their fields were zeroed at the top.
-        If KreisR + ZeichenR + SkalaR + TonR > 0 Then
+        Dim intRichtigeGesamt As Integer = KreisR + ZeichenR + SkalaR + TonR
+        If intRichtigeGesamt > 0 Then
             lblMWGesamt.Text = Format((KreisMW * KreisR + ZeichenMW * ZeichenR +
-                                       SkalaMW * SkalaR + TonMW * TonR) / (KreisR + ZeichenR + SkalaR + TonR),
+                                       SkalaMW * SkalaR + TonMW * TonR) / intRichtigeGesamt,
                                       "##,##0") & " ms"
         Else
             lblMWGesamt.Text = " - "
@@ -608,9 +609,9 @@ Partial Public Class Ergebnis
         ' Overall quality pools all responses of all tasks rather than averaging the per-task
         ' percentages. For example, Kreis with 9 of 10 correct and Ton with 1 of 10 correct gives
         ' 10 / 20 = 50%.
-        If SkalaR + KreisR + ZeichenR + TonR + SkalaF + KreisF + ZeichenF + TonF + SkalaA + KreisA + ZeichenA + TonA > 0 Then
-            lblQualitätGesamt.Text = Format(100 * (SkalaR + KreisR + ZeichenR + TonR) / (SkalaR + KreisR + ZeichenR + TonR + SkalaF + KreisF + ZeichenF + TonF + SkalaA + KreisA + ZeichenA + TonA),
-                                            "##0") & "%"
+        Dim intAntwortenGesamt As Integer = intRichtigeGesamt + SkalaF + KreisF + ZeichenF + TonF + SkalaA + KreisA + ZeichenA + TonA
+        If intAntwortenGesamt > 0 Then
+            lblQualitätGesamt.Text = Format(100 * intRichtigeGesamt / intAntwortenGesamt, "##0") & "%"
         Else
             lblQualitätGesamt.Text = " - "
         End If
