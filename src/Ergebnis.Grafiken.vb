@@ -38,7 +38,7 @@ Partial Public Class Ergebnis
             intPic_1_Pos_X = 625 + X_Null
         End If
 
-        Dim i, intAnz0, intAuszugszahl, intAuszugszahlPos As Integer
+        Dim i, intAuszugszahl, intAuszugszahlPos As Integer
 
         g.DrawLine(penAchse, 15, Y_Null, intPic_1_Pos_X + 50, Y_Null)
 
@@ -62,7 +62,7 @@ Partial Public Class Ergebnis
                 Else
                     intAuszugszahlPos = 13
                 End If
-                g.DrawString(CStr(i * intXEinheit), fontAchse, Brushes.Black, CSng((i * 50) + X_Null - intAuszugszahlPos), CSng(Y_Null + 6))
+                g.DrawString(CStr(i * intXEinheit), fontAchse, Brushes.Black, (i * 50) + X_Null - intAuszugszahlPos, Y_Null + 6)
             Next i
         Else
             For i = 1 To Int(1 + intPic_1_Pos_X / intPkteProTraining)
@@ -70,13 +70,13 @@ Partial Public Class Ergebnis
 
                 intAuszugszahl = i * intXEinheit
                 If intAuszugszahl < 10 Then
-                    g.DrawString(CStr(i * intXEinheit), fontAchse, Brushes.Black, CSng((i * intXEinheit) + X_Null - 5), CSng(Y_Null + 6))
+                    g.DrawString(CStr(i * intXEinheit), fontAchse, Brushes.Black, (i * intXEinheit) + X_Null - 5, Y_Null + 6)
                 ElseIf intAuszugszahl < 100 Then
-                    g.DrawString(CStr((i * intXEinheit)), fontAchse, Brushes.Black, CSng((i * intXEinheit) + X_Null - 7), CSng(Y_Null + 6))
+                    g.DrawString(CStr(i * intXEinheit), fontAchse, Brushes.Black, (i * intXEinheit) + X_Null - 7, Y_Null + 6)
                 ElseIf intAuszugszahl < 1000 Then
-                    g.DrawString(CStr((i * intXEinheit)), fontAchse, Brushes.Black, CSng((i * intXEinheit) + X_Null - 11), CSng(Y_Null + 6))
+                    g.DrawString(CStr(i * intXEinheit), fontAchse, Brushes.Black, (i * intXEinheit) + X_Null - 11, Y_Null + 6)
                 Else
-                    g.DrawString(CStr((i * intXEinheit)), fontAchse, Brushes.Black, CSng((i * intXEinheit) + X_Null - 13), CSng(Y_Null + 6))
+                    g.DrawString(CStr(i * intXEinheit), fontAchse, Brushes.Black, (i * intXEinheit) + X_Null - 13, Y_Null + 6)
                 End If
             Next i
         End If
@@ -134,7 +134,7 @@ Partial Public Class Ergebnis
 
     Private Sub LangzeitVerlaufEinlesen()
 
-        Dim nix As Integer
+        Dim intAnzGezählteFelder As Integer
         Dim intAnzTrainingsAufgStrukturen As Integer
         Dim intAnzTrainingsAufgStruktureOhneTraingsdaten As Integer
         Dim sngSummeMW, sngSummeQual, sngSummePkte As Single
@@ -174,55 +174,55 @@ Partial Public Class Ergebnis
         ' Each training is reduced to one point per measure: the mean over its task fields that
         ' have a reaction-time mean above zero.
         For i = 0 To amtTrainingsdaten.Count - 1
-            nix = 0
+            intAnzGezählteFelder = 0
             sngSummeMW = 0
             sngSummeQual = 0
             sngSummePkte = 0
 
             If amtTrainingsdaten(i).TrainAufgMW_LO > 0 Then
-                nix += 1
+                intAnzGezählteFelder += 1
                 sngSummeMW += amtTrainingsdaten(i).TrainAufgMW_LO
                 sngSummeQual += amtTrainingsdaten(i).TrainAufgQual_LO
                 sngSummePkte += amtTrainingsdaten(i).TrainAufgPkte_LO
             End If
 
             If amtTrainingsdaten(i).TrainAufgMW_MO > 0 Then
-                nix += 1
+                intAnzGezählteFelder += 1
                 sngSummeMW += amtTrainingsdaten(i).TrainAufgMW_MO
                 sngSummeQual += amtTrainingsdaten(i).TrainAufgQual_MO
                 sngSummePkte += amtTrainingsdaten(i).TrainAufgPkte_MO
             End If
 
             If amtTrainingsdaten(i).TrainAufgMW_RO > 0 Then
-                nix += 1
+                intAnzGezählteFelder += 1
                 sngSummeMW += amtTrainingsdaten(i).TrainAufgMW_RO
                 sngSummeQual += amtTrainingsdaten(i).TrainAufgQual_RO
                 sngSummePkte += amtTrainingsdaten(i).TrainAufgPkte_RO
             End If
 
             If amtTrainingsdaten(i).TrainAufgMW_LU > 0 Then
-                nix += 1
+                intAnzGezählteFelder += 1
                 sngSummeMW += amtTrainingsdaten(i).TrainAufgMW_LU
                 sngSummeQual += amtTrainingsdaten(i).TrainAufgQual_LU
                 sngSummePkte += amtTrainingsdaten(i).TrainAufgPkte_LU
             End If
 
             If amtTrainingsdaten(i).TrainAufgMW_MU > 0 Then
-                nix += 1
+                intAnzGezählteFelder += 1
                 sngSummeMW += amtTrainingsdaten(i).TrainAufgMW_MU
                 sngSummeQual += amtTrainingsdaten(i).TrainAufgQual_MU
                 sngSummePkte += amtTrainingsdaten(i).TrainAufgPkte_MU
             End If
 
             If amtTrainingsdaten(i).TrainAufgMW_RU > 0 Then
-                nix += 1
+                intAnzGezählteFelder += 1
                 sngSummeMW += amtTrainingsdaten(i).TrainAufgMW_RU
                 sngSummeQual += amtTrainingsdaten(i).TrainAufgQual_RU
                 sngSummePkte += amtTrainingsdaten(i).TrainAufgPkte_RU
             End If
 
             If amtTrainingsdaten(i).TrainAufgMW_Ton > 0 Then
-                nix += 1
+                intAnzGezählteFelder += 1
                 sngSummeMW += amtTrainingsdaten(i).TrainAufgMW_Ton
                 sngSummeQual += amtTrainingsdaten(i).TrainAufgQual_Ton
                 sngSummePkte += amtTrainingsdaten(i).TrainAufgPkte_Ton
@@ -231,11 +231,11 @@ Partial Public Class Ergebnis
             ' Reaction time and quality are averaged over the counted fields. Points are summed,
             ' then scaled by 60000 / TrainingsDauer, e.g. 120 points with a TrainingsDauer of
             ' 300000 give 24 per minute.
-            If nix > 0 Then
-                sngSummeMW = sngSummeMW / nix
+            If intAnzGezählteFelder > 0 Then
+                sngSummeMW = sngSummeMW / intAnzGezählteFelder
                 sngMWLangzeit += sngSummeMW
 
-                sngSummeQual = sngSummeQual / nix
+                sngSummeQual = sngSummeQual / intAnzGezählteFelder
                 sngQualLangzeit += sngSummeQual
 
                 sngSummePkte = (sngSummePkte * 60000) / amtTrainingsdaten(i).TrainingsDauer
@@ -245,7 +245,7 @@ Partial Public Class Ergebnis
             ' Trainings without any counted field get no reaction-time point. Later points move up
             ' by the running gap count, but X still uses i, so the gap stays visible on the time
             ' axis.
-            If nix > 0 Then ' Mittelwert
+            If intAnzGezählteFelder > 0 Then ' Mittelwert
                 ptsMWs(i - intAnzTrainingsAufgStruktureOhneTraingsdaten).X = ((i + 1) * intPkteProTraining) + X_Null
                 ' A mean of 1000 lands 50 px above the axis, one tick step, matching the seconds
                 ' labels of the Y axis.

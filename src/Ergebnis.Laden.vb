@@ -49,12 +49,6 @@ Partial Public Class Ergebnis
     ''' </summary>
     Private Sub Ergebnis_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim sNeuerGrösseFürEinzel As Size
-        Dim pErgLoadingLoc As Point
-
-        sNeuerGrösseFürEinzel.Height = 719
-        sNeuerGrösseFürEinzel.Width = 980
-
         sizGrösseZuvor.Height = 718
         sizGrösseZuvor.Width = 980
 
@@ -134,7 +128,6 @@ Partial Public Class Ergebnis
             lblZusfassName.Text = ""
             lblZusfassNameA.Text = ""
             lblGesamtPunkte.Text = " - "
-            lblGesamtPunkte.Text = " - "
             lblPunkteProMinute.Text = " - "
             lblMWGesamt.Text = " - "
             lblQualitätGesamt.Text = " - "
@@ -145,9 +138,7 @@ Partial Public Class Ergebnis
         sizGrösseZuvor = Me.Size
 
         pnlEinzelLoading.Visible = True
-        pErgLoadingLoc.X = 20
-        pErgLoadingLoc.Y = 20
-        pnlEinzelLoading.Location = pErgLoadingLoc
+        pnlEinzelLoading.Location = New Point(20, 20)
 
         If blnErgebnisAnzeigeOhneTraining = False Then
             bgwBackgroundWorker.RunWorkerAsync()

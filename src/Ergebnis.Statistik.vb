@@ -3,7 +3,6 @@ Partial Public Class Ergebnis
 
     Private Sub TextErgebnisseAnzeigen()
         Dim objMW_MD_SD_Punkte() As Object
-        Dim Formgröße As New System.Drawing.Size(980, 719)
         Dim i As Integer
 
         ' Every per-task field is reset first because the totals at the end add up all four tasks
@@ -302,7 +301,7 @@ Partial Public Class Ergebnis
         ' pattern of the current culture.
         lblZusfassDaten.Text = "Trainingszeit: " & Int(TrainingszeitspanneInMS / 60000) & " Min " _
                 & Format(Int((TrainingszeitspanneInMS - Int(TrainingszeitspanneInMS / 60000) * 60000) / 1000), "00") & " Sek; " _
-                & Format(datStartzeit.ToString("F"))
+                & datStartzeit.ToString("F")
         lblZusfassDatenA.Text = lblZusfassDaten.Text
 
         ' Plain assignment discards any text from an earlier call before the report is rebuilt.

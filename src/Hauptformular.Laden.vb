@@ -129,7 +129,6 @@ Partial Public Class Hauptformular
         ' A NumericUpDown throws ArgumentOutOfRangeException if Value lies outside its
         ' Minimum..Maximum, so intUserMaximalMenge must fall within that range.
         updMaxUsers.Value = intUserMaximalMenge
-        updMaxUsers.Value = intUserMaximalMenge
 
         ' This branch runs after ZKeySearchNCheck, so it sees blnVollversion as that call left it.
         If blnVollversion = True Then

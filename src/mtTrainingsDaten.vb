@@ -518,7 +518,7 @@ Friend Class mtTrainingsDaten
         If Not TypeOf (o) Is mtTrainingsDaten Then
             Throw New ArgumentException( _
                 "o muss vom Typ 'mtErgebnisDaten'sein, ist aber vom Typ '" & _
-                TypeName(o).ToString() & "'.")
+                TypeName(o) & "'.")
         End If
 
         ' This conversion cannot fail, because the type test above has passed.
