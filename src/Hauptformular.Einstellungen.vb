@@ -290,10 +290,10 @@ Partial Public Class Hauptformular
 
             MainSavePath_Prüfen_und_Erstellen()
 
-            Dim chrOrdner As New DirectoryInfo(strMainSavePath)
+            Dim dirOrdner As New DirectoryInfo(strMainSavePath)
 
-            If Not chrOrdner.Exists Then
-                chrOrdner.CreateSubdirectory(strMainSavePath)
+            If Not dirOrdner.Exists Then
+                dirOrdner.CreateSubdirectory(strMainSavePath)
             End If
 
             Dim SWFehler As New StreamWriter(strMainSavePath + "ZDivide.log", True)
@@ -316,8 +316,8 @@ Partial Public Class Hauptformular
     ''' choice fails.
     ''' </summary>
     Private Sub MainSavePath_Prüfen_und_Erstellen()
-        Dim chrOrdner As DirectoryInfo
-        Dim chrDatei1, chrDatei2 As FileInfo
+        Dim dirOrdner As DirectoryInfo
+        Dim filDatei1, filDatei2 As FileInfo
         Dim strDateiPrüfPfad As String = ""
         ' Starts as True so that every failure path, including the Catch block, leaves saving
         ' switched off.
@@ -337,8 +337,8 @@ Partial Public Class Hauptformular
                 If Not Strings.Right(strDateiPrüfPfad, 1) = "\" Then
                     strDateiPrüfPfad = strDateiPrüfPfad & "\"
                 End If
-                chrOrdner = New DirectoryInfo(strDateiPrüfPfad)
-                If Not chrOrdner.Exists OrElse DateiOrdner_Prüfen(strDateiPrüfPfad, strDateiPrüfPfad & "WriTestZ.tmp") < 1 Then
+                dirOrdner = New DirectoryInfo(strDateiPrüfPfad)
+                If Not dirOrdner.Exists OrElse DateiOrdner_Prüfen(strDateiPrüfPfad, strDateiPrüfPfad & "WriTestZ.tmp") < 1 Then
                     strDateiPrüfPfad = ""
                     rbtUseStandardSavePath.Checked = True
                 Else
@@ -349,9 +349,9 @@ Partial Public Class Hauptformular
 
             ' Sound training needs both files in the program folder, whatever save folder is
             ' chosen.
-            chrDatei1 = New FileInfo(strAppPath & "Wavhoch.wav")
-            chrDatei2 = New FileInfo(strAppPath & "Wavtief.wav")
-            If Not chrDatei1.Exists Or Not chrDatei2.Exists Then
+            filDatei1 = New FileInfo(strAppPath & "Wavhoch.wav")
+            filDatei2 = New FileInfo(strAppPath & "Wavtief.wav")
+            If Not filDatei1.Exists Or Not filDatei2.Exists Then
                 chkTonTraining.Enabled = False
             End If
 
@@ -431,7 +431,7 @@ Partial Public Class Hauptformular
     Private Function DateiOrdner_Prüfen(ByVal OrdnerErstellPfad As String, ByVal DateiPrüfPfad As String) As Integer
 
         Dim Fehlermeldung As String = "Fehler in " & "Datei-Schreibprüfung in: " & OrdnerErstellPfad
-        Dim chrOrdner As New DirectoryInfo(OrdnerErstellPfad)
+        Dim dirOrdner As New DirectoryInfo(OrdnerErstellPfad)
 
 
         DateiOrdner_Prüfen = 0
@@ -440,8 +440,8 @@ Partial Public Class Hauptformular
         End If
         Try
             System.IO.Directory.CreateDirectory(OrdnerErstellPfad)
-            Dim chrDatei As New FileInfo(DateiPrüfPfad)
-            Dim SWTestdatei As StreamWriter = chrDatei.AppendText
+            Dim filDatei As New FileInfo(DateiPrüfPfad)
+            Dim SWTestdatei As StreamWriter = filDatei.AppendText
             ' The explanatory header goes only into a new file, so a test file left behind by
             ' failed deletes holds one header and then one stamped line per attempt.
             If SWTestdatei.BaseStream.Length = 0 Then
@@ -451,7 +451,7 @@ Partial Public Class Hauptformular
             SWTestdatei.Close()
             ' Set between Close and Delete so that a failing Delete returns 1, not 0.
             DateiOrdner_Prüfen = 1
-            chrDatei.Delete()
+            filDatei.Delete()
             DateiOrdner_Prüfen = 2
             If blnVerbooseMode = True Then
                 MsgBox("DateiOrdner_Prüfen: korrekt beendet", MsgBoxStyle.MsgBoxSetForeground)
@@ -543,20 +543,20 @@ Partial Public Class Hauptformular
                 ' Picks the option at or above the stored value: 3000 selects 3.0 s, 3001 selects
                 ' 4.0 s, and anything up to 1500 selects 1.5 s. Adaptivity codes outside 0 to 2
                 ' leave all tempo radios unchanged.
-                Dim JetztZeit As Short = uoaReizTakt(cboUsername.SelectedIndex)
-                If JetztZeit > 6000 Then
+                Dim shtReizTakt As Short = uoaReizTakt(cboUsername.SelectedIndex)
+                If shtReizTakt > 6000 Then
                     rbtSekunden_8_0.Checked = True
-                ElseIf JetztZeit > 5000 Then
+                ElseIf shtReizTakt > 5000 Then
                     rbtSekunden_6_0.Checked = True
-                ElseIf JetztZeit > 4000 Then
+                ElseIf shtReizTakt > 4000 Then
                     rbtSekunden_5_0.Checked = True
-                ElseIf JetztZeit > 3000 Then
+                ElseIf shtReizTakt > 3000 Then
                     rbtSekunden_4_0.Checked = True
-                ElseIf JetztZeit > 2500 Then
+                ElseIf shtReizTakt > 2500 Then
                     rbtSekunden_3_0.Checked = True
-                ElseIf JetztZeit > 2000 Then
+                ElseIf shtReizTakt > 2000 Then
                     rbtSekunden_2_5.Checked = True
-                ElseIf JetztZeit > 1500 Then
+                ElseIf shtReizTakt > 1500 Then
                     rbtSekunden_2_0.Checked = True
                 Else
                     rbtSekunden_1_5.Checked = True
@@ -586,21 +586,21 @@ Partial Public Class Hauptformular
         ' 1080 gives 1080 / 1920 = 0.5625, which is below 0.75, so the width becomes 1440 with the
         ' height at 1080, and 1280_960 is selected. A stored width of 0 makes the ratio infinite
         ' or NaN, the Else branch sets the height to 0, and 800_600 remains.
-        Dim intFensterH As Single = uoaAnzeigeMinimumHeigth(cboUsername.SelectedIndex)
-        Dim intFensterW As Single = uoaAnzeigeMinimumWidth(cboUsername.SelectedIndex)
-        If My.Computer.Screen.Bounds.Width < intFensterW Then intFensterW = My.Computer.Screen.Bounds.Width
-        If My.Computer.Screen.Bounds.Height < intFensterH Then intFensterH = My.Computer.Screen.Bounds.Height
-        If intFensterH / intFensterW < 0.75 Then
-            intFensterW = intFensterH * 4.0F / 3.0F
+        Dim sngFensterH As Single = uoaAnzeigeMinimumHeigth(cboUsername.SelectedIndex)
+        Dim sngFensterW As Single = uoaAnzeigeMinimumWidth(cboUsername.SelectedIndex)
+        If My.Computer.Screen.Bounds.Width < sngFensterW Then sngFensterW = My.Computer.Screen.Bounds.Width
+        If My.Computer.Screen.Bounds.Height < sngFensterH Then sngFensterH = My.Computer.Screen.Bounds.Height
+        If sngFensterH / sngFensterW < 0.75 Then
+            sngFensterW = sngFensterH * 4.0F / 3.0F
         Else
-            intFensterH = intFensterW * 3.0F / 4.0F
+            sngFensterH = sngFensterW * 3.0F / 4.0F
         End If
         rbtDPI_800_600.Checked = True
         ' The thresholds lie a little below 768, 960 and 1200, so a height slightly short of a
         ' mode still selects it.
-        If intFensterH >= 738.0F Then rbtDPI_1024_768.Checked = True
-        If intFensterH >= 930.0F Then rbtDPI_1280_960.Checked = True
-        If intFensterH >= 1170.0F Then rbtDPI_1600_1200.Checked = True
+        If sngFensterH >= 738.0F Then rbtDPI_1024_768.Checked = True
+        If sngFensterH >= 930.0F Then rbtDPI_1280_960.Checked = True
+        If sngFensterH >= 1170.0F Then rbtDPI_1600_1200.Checked = True
 
         If uoaWkeitTyp(cboUsername.SelectedIndex) > 0 Then chkGlobalWKeit.Checked = True Else chkGlobalWKeit.Checked = False
         updKreisWKeit.Value = uoaWkeitKreis(cboUsername.SelectedIndex)
