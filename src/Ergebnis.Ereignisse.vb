@@ -7,8 +7,6 @@ Imports System.Drawing.Drawing2D
 Imports System.ComponentModel
 Imports System.Drawing.Printing
 
-Imports ZDivide.Universal
-
 Partial Public Class Ergebnis
     Inherits System.Windows.Forms.Form
 
